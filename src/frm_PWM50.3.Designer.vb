@@ -1,0 +1,60 @@
+Partial Class frm_PWM50
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents ckbx_1TFMN As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbx_1TFM As System.Windows.Forms.CheckBox
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents ckbx_1TRMN As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbx_1TRM As System.Windows.Forms.CheckBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox16 As System.Windows.Forms.GroupBox
+    Friend WithEvents rdbtn_RALDAREN As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbtn_Device As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents cmb_ModH As System.Windows.Forms.ComboBox
+    Friend WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents ckbx_PulseSkip As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbx_Full_Bridge As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox18 As System.Windows.Forms.GroupBox
+    Friend WithEvents cmb_Freq As System.Windows.Forms.ComboBox
+    Friend WithEvents Label108 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox19 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox20 As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl_deltaT As System.Windows.Forms.Label
+    Friend WithEvents cmb_DeltaT2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb_DeltaT1 As System.Windows.Forms.ComboBox
+    Friend WithEvents btn_Reset As System.Windows.Forms.Button
+    Friend WithEvents btn_ADT As System.Windows.Forms.Button
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents ckbx_2FVSN As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbx_2FVS As System.Windows.Forms.CheckBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents ckbx_2RVSN As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbx_2RVS As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents ckbx_1FVSN As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbx_1FVS As System.Windows.Forms.CheckBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents ckbx_1RVSN As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbx_1RVS As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents ckbx_BFVSN As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbx_BFVS As System.Windows.Forms.CheckBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents ckbx_BRVSN As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbx_BRVS As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents ckbx_AFVSN As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbx_AFVS As System.Windows.Forms.CheckBox
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+
+End Class

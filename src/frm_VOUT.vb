@@ -1,0 +1,97 @@
+Partial Public Class frm_VOUT
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents swf_VOUT As AxShockwaveFlashObjects.AxShockwaveFlash
+
+    Private Sub Get_Data()
+
+        ' Starts from zeros so that a failed read leaves no values from an earlier load.
+        Array.Clear(BAR_VOUT, 0, 960)
+
+        ' Any failed read exits before clamping, so nothing is written back from a partial set.
+        If Get_Val("bar", Me.Name) = False Then Exit Sub
+        If Get_Val("bar_3", Me.Name) = False Then Exit Sub
+        If Get_Val("bar_4", Me.Name) = False Then Exit Sub
+        If Get_Val("bar_5", Me.Name) = False Then Exit Sub
+        If Get_Val("bar_6", Me.Name) = False Then Exit Sub
+        If Get_Val("bar_7", Me.Name) = False Then Exit Sub
+        If Get_Val("bar_9", Me.Name) = False Then Exit Sub
+        If Get_Val("bar_11", Me.Name) = False Then Exit Sub
+        If Get_Val("bar_13", Me.Name) = False Then Exit Sub
+        If Get_Val("VOUT_TRIM", Me.Name) = False Then Exit Sub
+
+
+        If VOUT_TRIM(Me.Name) < 0 Then
+            swf_VOUT.SetVariable("ll_0", V_2_Y(0))
+        Else
+            ' Maps trim onto a 415-unit span ending at 479. Trim 6 with max 12 gives 479 - 208 =
+            ' 271. This uses the trim as read, before the clamp below.
+            swf_VOUT.SetVariable("ll_0", 479 - Math.Ceiling((VOUT_TRIM(Me.Name) / VOUT_Max(Me.Name)) * 415))
+        End If
+
+
+        '//////////////////////////////////////////////////////////////////
+        If BAR_VOUT(0, Me.Name) > VOUT_Max(Me.Name) Then
+            BAR_VOUT(0, Me.Name) = VOUT_Max(Me.Name)
+            Set_Val("bar", Me.Name)
+        End If
+
+        ' Must follow the bar clamp, since it uses the clamped bar. Max 12, bar 11, trim 2 gives
+        ' trim 1.
+        If BAR_VOUT(0, Me.Name) + VOUT_TRIM(Me.Name) > VOUT_Max(Me.Name) Then
+            VOUT_TRIM(Me.Name) = VOUT_Max(Me.Name) - BAR_VOUT(0, Me.Name)
+            Set_Val("VOUT_TRIM", Me.Name)
+        End If
+
+        If BAR_VOUT(3, Me.Name) > VOUT_Max(Me.Name) Then
+            BAR_VOUT(3, Me.Name) = VOUT_Max(Me.Name)
+            Set_Val("bar_3", Me.Name)
+        End If
+
+        If BAR_VOUT(4, Me.Name) > VOUT_Max(Me.Name) Then
+            BAR_VOUT(4, Me.Name) = VOUT_Max(Me.Name)
+            Set_Val("bar_4", Me.Name)
+        End If
+
+        If BAR_VOUT(5, Me.Name) > VOUT_Max(Me.Name) Then
+            BAR_VOUT(5, Me.Name) = VOUT_Max(Me.Name)
+            Set_Val("bar_5", Me.Name)
+        End If
+
+        If BAR_VOUT(6, Me.Name) > VOUT_Max(Me.Name) Then
+            BAR_VOUT(6, Me.Name) = VOUT_Max(Me.Name)
+            Set_Val("bar_6", Me.Name)
+        End If
+
+        If BAR_VOUT(7, Me.Name) > VOUT_Max(Me.Name) Then
+            BAR_VOUT(7, Me.Name) = VOUT_Max(Me.Name)
+            Set_Val("bar_7", Me.Name)
+        End If
+
+        If BAR_VOUT(9, Me.Name) > VOUT_Max(Me.Name) Then
+            BAR_VOUT(9, Me.Name) = VOUT_Max(Me.Name)
+            Set_Val("bar_9", Me.Name)
+        End If
+
+        If BAR_VOUT(11, Me.Name) > VOUT_Max(Me.Name) Then
+            BAR_VOUT(11, Me.Name) = VOUT_Max(Me.Name)
+            Set_Val("bar_11", Me.Name)
+        End If
+
+
+        If BAR_VOUT(13, Me.Name) > VOUT_Max(Me.Name) Then
+            BAR_VOUT(13, Me.Name) = VOUT_Max(Me.Name)
+            Set_Val("bar_13", Me.Name)
+        End If
+
+        ' If this read fails, Form_Setup is skipped after the clamped values have already been
+        ' written.
+        If Get_Val("Transition Rate", Me.Name) = False Then Exit Sub
+
+        Form_Setup()
+
+
+    End Sub
+
+
+End Class
