@@ -122,7 +122,7 @@ Module md_Aardvark_RALDAREN
         End If
     End Sub
     Public Sub Add_Devices()
-        Dim Backup_Device_Address(63, 3) As Integer
+        Dim Backup_Device_Address(63, 3) As Long
         Dim Backup_Reg_Value(511, 63) As Integer
         Dim Backup_Board(33, 63) As Long
         Dim Index As Integer

@@ -251,9 +251,9 @@ Module md_GUI_Enviornment
             End If
 
          Case "Monitor"
-            ' Same caption as "Indicators" and "Indicators2". Only one of the three forms can be
-            ' open per device.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Flags and Readings"
+            ' The board picture with live readings. Its Flags_Readings command opens "Indicators2"
+            ' beside it.
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Monitor"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -262,7 +262,7 @@ Module md_GUI_Enviornment
             Next
             If Not is_open Then
 
-               Dim child As New frm_Indicators2
+               Dim child As New frm_Monitor_Main
                child.MdiParent = frm_Main
                child.Text = obj_name
                child.Name = id.ToString
@@ -754,8 +754,7 @@ Module md_GUI_Enviornment
 
          Case "Indicators2"
 
-            ' Same caption as "Indicators" and "Monitor". An already open frm_IndFlags or
-            ' frm_Indicators2 is selected instead.
+            ' Same caption as "Indicators": an already open frm_IndFlags is selected instead.
             obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Flags and Readings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
@@ -765,7 +764,7 @@ Module md_GUI_Enviornment
             Next
             If Not is_open Then
 
-               Dim child As New frm_Indicators2
+               Dim child As New frm_IndFlags
                child.MdiParent = frm_Main
                child.Text = obj_name
                child.Name = id.ToString
