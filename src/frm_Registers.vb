@@ -1,0 +1,2 @@
+' Placeholder, to be replaced.
+Public Class frm_Registers : Inherits Form : End Class

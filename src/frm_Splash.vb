@@ -1,0 +1,2 @@
+' Placeholder, to be replaced.
+Public Class frm_Splash : Inherits Form : End Class

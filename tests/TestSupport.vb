@@ -1,0 +1,28 @@
+''' <summary>
+''' Brings the program to where the scan window leaves it: the register files loaded and the
+''' stand-in's adapters added, as a user who ticks every adapter and confirms would.
+''' </summary>
+Module TestSupport
+
+    Public Sub Connect(Optional ByVal devices As String = "1")
+        Environment.SetEnvironmentVariable("AARDVARK_STUB", devices)
+        Close_Windows()
+        Load_Reg_Map()
+        Load_SFReg_Map()
+        Find_Devices()
+        For row As Integer = 0 To 7
+            If Device_Address_Temp(row, 0) <> 0 Then Device_Address_Temp(row, 10) = -1
+        Next
+        Global_ID = 0
+        Add_Devices()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Closes every device window, leaving the fixed panels.</summary>
+    Public Sub Close_Windows()
+        For Each child As Form In MyProject.Forms.frm_Main.MdiChildren
+            If IsNumeric(child.Name) Then child.Close()
+        Next
+        Application.DoEvents()
+    End Sub
+End Module
