@@ -267,6 +267,12 @@ Partial Public Class frm_Link
 #Region "Write_Protect Button"
 
     Private Sub btn_Wprotect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Wprotect.Click
+        ' The button does what its tooltip says.
+        If W_Protect_btnOn(Global_ID) = 1 Then
+            Write_Protect_btn(Global_ID)
+        Else
+            Chip_Pass_btn(Global_ID)
+        End If
     End Sub
 #End Region
 
