@@ -6,6 +6,7 @@ Module TestSupport
 
     Public Sub Connect(Optional ByVal devices As String = "1")
         Environment.SetEnvironmentVariable("AARDVARK_STUB", devices)
+        Place_Data_Files()
         Close_Windows()
         Load_Reg_Map()
         Load_SFReg_Map()
@@ -16,6 +17,21 @@ Module TestSupport
         Global_ID = 0
         Add_Devices()
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' The program reads its data files beside the exe (Application.StartupPath), which under the
+    ''' test host is the host's own folder: the files the build copied beside the tests go there.
+    ''' </summary>
+    Public Sub Place_Data_Files()
+        Dim source As String = AppDomain.CurrentDomain.BaseDirectory
+        If IO.Path.GetFullPath(source).TrimEnd("/"c) = IO.Path.GetFullPath(Application.StartupPath).TrimEnd("/"c) Then Exit Sub
+        For Each file As String In IO.Directory.GetFiles(IO.Path.Combine(source, "Restricted"), "*", IO.SearchOption.AllDirectories).Concat({IO.Path.Combine(source, "Simulation.51s")})
+            If Not IO.File.Exists(file) Then Continue For
+            Dim target As String = IO.Path.Combine(Application.StartupPath, file.Substring(source.Length).TrimStart("/"c))
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(target))
+            IO.File.Copy(file, target, True)
+        Next
     End Sub
 
     ''' <summary>Closes every device window, leaving the fixed panels.</summary>
