@@ -14,6 +14,7 @@ Public Class frm_Main
             Window.Close()
         Next
         Scan = True
+        Close_Aardvark()
     End Sub
 
     Private Sub frm_Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -1,0 +1,115 @@
+Imports System.IO
+
+''' <summary>
+''' Startup, the scan window, the window navigator and the I2C spy, through the program's own
+''' windows with the stand-in adapter.
+''' </summary>
+Public Class StartupTests
+    Implements IDisposable
+    Private _placed As New List(Of String)              ' files and folders this test put beside the host
+
+    Public Sub New()
+        ' The program reads its data files beside the running executable, which under dotnet test
+        ' is the test host: they are put there for the test and removed afterwards.
+        Dim from As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim files As New List(Of String)(Directory.GetFiles(Path.Combine(from, "Restricted"), "*", SearchOption.AllDirectories))
+        files.Add(Path.Combine(from, "Simulation.51s"))
+        For Each f As String In files
+            Dim target As String = Path.Combine(Application.StartupPath, f.Substring(from.Length).TrimStart("/"c, "\"c))
+            Dim top As String = Path.GetDirectoryName(target)
+            If Not Directory.Exists(top) Then
+                Do Until Directory.Exists(Path.GetDirectoryName(top)) : top = Path.GetDirectoryName(top) : Loop
+                _placed.Add(top)
+                Directory.CreateDirectory(Path.GetDirectoryName(target))
+            End If
+            If Not File.Exists(target) Then _placed.Add(target)
+            If Not _placed.Contains(target) AndAlso File.ReadAllText(target) = File.ReadAllText(f) Then Continue For
+            File.Copy(f, target, True)
+        Next
+        MyProject.Forms.frm_Main.Show()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each p As String In _placed
+            If File.Exists(p) Then File.Delete(p) Else If Directory.Exists(p) Then Directory.Delete(p, True)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Startup_loads_the_maps_shows_the_panels_and_the_scan_connects_the_chip()
+        Environment.SetEnvironmentVariable("AARDVARK_STUB", "1")
+        Close_Windows()
+        Array.Clear(Reg, 0, Reg.Length) : Array.Clear(Freq_Look, 0, Freq_Look.Length) : Array.Clear(OTW_Val, 0, OTW_Val.Length)
+        MyProject.Forms.frm_Devices.Hide()
+        MyProject.Forms.frm_Splash.Show()
+        Application.DoEvents()
+
+        Assert.Equal("VOUT_COMMAND", Reg(&H21, 0))
+        Assert.Equal(&HF8C3, CInt(Freq_Look(0, 7)))     ' 97.5 kHz
+        Assert.Equal(625.0!, Freq_Look(1, 63))
+        Assert.NotEqual(0.0!, OTW_Val(3, 255))
+        For Each panel As Form In New Form() {MyProject.Forms.frm_Link, MyProject.Forms.frm_Tools, MyProject.Forms.frm_Win_Navi, MyProject.Forms.frm_Struct_Navi, MyProject.Forms.frm_DashBoard, MyProject.Forms.frm_Devices}
+            Assert.True(panel.Visible, panel.Name)
+        Next
+        Assert.Equal(1, MyProject.Forms.frm_Devices.clb_Devices.Items.Count)
+        Assert.EndsWith(" 70h", CStr(MyProject.Forms.frm_Devices.clb_Devices.Items(0)))
+
+        MyProject.Forms.frm_Devices.btn_Connect.PerformClick()
+        Application.DoEvents()
+        Assert.False(Simulation_Mode)
+        Assert.Equal(1, Num_Dev)
+        Assert.Equal(&H70L, Device_Address(0, 2))
+        Assert.Contains(MyProject.Forms.frm_Main.MdiChildren, Function(w) w.Text = "..345-70h: Monitor")
+        Assert.Contains("..345-70h: Monitor", MyProject.Forms.frm_Win_Navi.lst_Win.Items.Cast(Of String))
+        Assert.Equal(4.0, Board(1, 0))                  ' the default board file's primary turns
+    End Sub
+
+    <Fact>
+    Public Sub With_no_adapter_Connect_gives_simulation_mode_with_the_simulation_settings()
+        Close_Windows()
+        Load_Reg_Map()
+        Environment.SetEnvironmentVariable("AARDVARK_STUB", "0")
+        MyProject.Forms.frm_Devices.Hide()              ' showing it again runs a new scan
+        MyProject.Forms.frm_Devices.Show()
+        Application.DoEvents()
+        Assert.Equal(0, MyProject.Forms.frm_Devices.clb_Devices.Items.Count)
+
+        MyProject.Forms.frm_Devices.btn_Connect.PerformClick()
+        Application.DoEvents()
+        Assert.True(Simulation_Mode)
+        Assert.Equal(&HFA, Reg_Value(&H33, 0))          ' FREQUENCY_SWITCH from Simulation.51s
+        Assert.Equal("Simulation", MyProject.Forms.frm_Tools.lblrf.Text)
+        Assert.False(MyProject.Forms.frm_Devices.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Navigator_adds_removes_and_ignores_an_unknown_caption()
+        MyProject.Forms.frm_Win_Navi.lst_Win.Items.Clear()
+        MyProject.Forms.frm_Win_Navi.Add_Win("..345-70h: Setup")
+        MyProject.Forms.frm_Win_Navi.Add_Win("..345-70h: Monitor")
+        MyProject.Forms.frm_Win_Navi.Del_Win("..345-70h: Setup")
+        MyProject.Forms.frm_Win_Navi.Del_Win("..345-71h: Setup")
+        Assert.Equal(New String() {"..345-70h: Monitor"}, MyProject.Forms.frm_Win_Navi.lst_Win.Items.Cast(Of String).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Spy_logs_a_read_only_while_Read_is_ticked_and_not_paused()
+        Connect()
+        Dim data As Integer
+        MyProject.Forms.frm_Spy.Show()
+        MyProject.Forms.frm_Spy.lv.Items.Clear()
+        MyProject.Forms.frm_Spy.ckbx_Read.Checked = True
+        I2C(0, &H21, "R", 15, 0, data)
+        Assert.Equal(1, MyProject.Forms.frm_Spy.lv.Items.Count)
+        Assert.Equal(7, MyProject.Forms.frm_Spy.lv.Items(0).SubItems.Count)
+
+        MyProject.Forms.frm_Spy.ckbx_Pause.Checked = True
+        I2C(0, &H21, "R", 15, 0, data)
+        MyProject.Forms.frm_Spy.ckbx_Pause.Checked = False
+        MyProject.Forms.frm_Spy.ckbx_Read.Checked = False
+        I2C(0, &H21, "R", 15, 0, data)
+        MyProject.Forms.frm_Spy.Close()
+        Assert.Equal(1, MyProject.Forms.frm_Spy.lv.Items.Count)
+    End Sub
+End Class
