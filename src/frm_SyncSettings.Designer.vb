@@ -39,7 +39,7 @@ Partial Class frm_SyncSettings
         'frm_SyncSettings
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1000, 524)
         Me.Controls.Add(Me.swf_SyncSettings)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None

@@ -3,6 +3,42 @@ Partial Public Class frm_VOUT
 
     Friend WithEvents swf_VOUT As AxShockwaveFlashObjects.AxShockwaveFlash
 
+    Private Sub frm_VOUT_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        Call Label_Refresh(Me.Text)
+        Selected_ID = Me.Name
+    End Sub
+
+    Private Sub frm_VOUT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        swf_VOUT.Movie = Application.StartupPath & "\" & "Restricted\SWF\VOUT.swf"
+        Call Get_Data()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the bars, the trim and the transition rate that Get_Data read (and clamped).
+    ''' </summary>
+    Public Sub Form_Setup()
+        For Each i As Integer In New Integer() {0, 3, 4, 5, 6, 7, 9, 11, 13}
+            swf_VOUT.SetVariable("ll_bar_" & i, V_2_Y(BAR_VOUT(i, Me.Name)))
+            swf_VOUT.SetVariable("_root.txt_bar_" & i & ".text", CStr(Math.Round(BAR_VOUT(i, Me.Name), 3)) + " V")
+        Next
+        swf_VOUT.SetVariable("_root.txt_trim.text", CStr(Math.Round(VOUT_TRIM(Me.Name), 3)) + " V")
+        ' Get_Val("Transition Rate") leaves the raw VOUT_TRANSITION_RATE in Reg_Value.
+        swf_VOUT.SetVariable("_root.cmb_Rate.selectedIndex", Tran_Rate_Conv(Reg_Value(&H27, Me.Name), "G", Me.Name))
+    End Sub
+
+    ' Volts to the panel's Y: 0 V at 479, VOUT_Max 415 units higher.
+    Private Function V_2_Y(ByVal v As Single) As Single
+        Return 479 - Math.Ceiling((v / VOUT_Max(Me.Name)) * 415)
+    End Function
+
+    Private Sub swf_VOUT_FSCommand(ByVal sender As Object, ByVal e As AxShockwaveFlashObjects._IShockwaveFlashEvents_FSCommandEvent) Handles swf_VOUT.FSCommand
+        Select Case e.command
+            Case "Close"
+                frm_Win_Navi.Del_Win(Me.Text)
+                Me.Close()
+        End Select
+    End Sub
+
     Private Sub Get_Data()
 
         ' Starts from zeros so that a failed read leaves no values from an earlier load.

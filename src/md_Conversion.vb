@@ -69,7 +69,21 @@ Partial Module md_Conversion
         Output_Power(1, id) = (Output_Voltage(1, id) * Output_Current(1, id))
         Output_Power(2, id) = (Output_Voltage(2, id) * Output_Current(2, id))
 
-
+        ' Scales of the conversion routines: the sensed values are read against the nominal
+        ' output voltage (VS, OVP, OPV_Nom(0)), input voltage (VF, ACSNS), input current (CS1,
+        ' IPI_Nom) and input current reflected to the secondary (CS1C, as CS3).
+        VS_Nom(id) = Output_Voltage(1, id) : OVP_Nom(id) = Output_Voltage(1, id) : OPV_Nom(0, id) = Output_Voltage(1, id)
+        VF_Nom(id) = Input_Voltage(1, id) : ACSNS_Nom(id) = Input_Voltage(1, id)
+        CS1_Nom(id) = Input_Current(1, id) : IPI_Nom(0, id) = Input_Current(1, id) : CS1C_Nom(id) = CS3(1, id)
+        ' The VOUT window clamps its set points to the top of the VS range.
+        VOUT_Max(id) = Output_Voltage(2, id)
+        ' Gauge nominals in Read_Val order: VIN, IIN, CS3, PIN, VOUT, IOUT, POUT, temperature,
+        ' duty cycle, switching frequency.
+        Dim nominal() As Single = {Input_Voltage(1, id), Input_Current(1, id), CS3(1, id), Input_Power(1, id), Output_Voltage(1, id), _
+                                   Output_Current(1, id), Output_Power(1, id), Temperature(1, id), Duty_Cycle(1, id), Frequency(1, id)}
+        For n As Integer = 0 To 9
+            Read_Nom(n, 0, id) = nominal(n)
+        Next
     End Sub
 
     Sub Cal_Limits(ByVal id As Integer)

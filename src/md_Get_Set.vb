@@ -43,14 +43,13 @@ Module md_Get_Set
                 ok = Rd(id, &H33, 15, 0, v)
                 If ok Then
                     SwitchFreq_Reg(id) = Search_Freq(v, id)
-                    SwitchFreq_Val(id) = Lin(v)                     ' linear11, kHz
+                    SwitchFreq_Val(id) = Freq_kHz(id, v)
                     AuxFreq_Val(id) = SwitchFreq_Val(id)
                     Filter_Freq(id) = SwitchFreq_Val(id) * 1000     ' the filter runs at fsw (Hz)
                 End If
             Case "Full Bridge"
                 ok = Rd(id, &HFE13, 0, 0, v)
-                Full_Bridge(id) = (v <> 0)
-                Board_Conf(2, id) = Full_Bridge(id)                 ' read by Mod_Threshold_Conversion
+                If ok Then Full_Bridge(id) = (v <> 0) : Board_Conf(2, id) = (v <> 0) ' Board_Conf for Mod_Threshold_Conversion
             Case "Modulation", "VS Enable"
                 For r = 0 To 2
                     ok = Rd(id, IIf(name = "Modulation", &HFE50, &HFE55) + r, 7, 0, v)
@@ -65,27 +64,27 @@ Module md_Get_Set
                 Next
             Case "ModH"
                 ok = Rd(id, &HFE3C, 6, 4, v)
-                ModH(1, id) = v : ModH(2, id) = Reg_2_ModH(v)       ' code for the PWM forms, % for Cal_Limits
+                If ok Then ModH(1, id) = v : ModH(2, id) = Reg_2_ModH(v) ' code for the PWM forms, % for Cal_Limits
             Case "ModL"
                 ok = Rd(id, &HFE3C, 1, 0, v)
-                ModL(1, id) = v : ModL(2, id) = Reg_2_ModL(v)
+                If ok Then ModL(1, id) = v : ModL(2, id) = Reg_2_ModL(v)
             Case "OUTA_R", "OUTA_F", "OUTB_R", "OUTB_F", "OUTC_R", "OUTC_F", "OUTD_R", "OUTD_F", "SR1_R", "SR1_F", "SR2_R", "SR2_F"
                 ok = Edge(name, id, "R")
             Case "Pulse Skip"
                 ok = Rd(id, &HFE3C, 7, 7, v)
-                PulseSkip(id) = (v <> 0)
+                If ok Then PulseSkip(id) = (v <> 0)
             Case "PS Threshold"
                 ok = Rd(id, &HFE69, 7, 0, PS_Threshold(id))         ' item i = i * 5 ns
             Case "FB Open Loop", "PWMD", "Overflow"
                 ok = Rd(id, OutReg(name), 5, 0, v)                  ' bits 0..5 = A, B, C, D, SR1, SR2
-                For i = 0 To 5
+                For i = 0 To IIf(ok, 5, -1)
                     If name = "FB Open Loop" Then FBOP(i, id) = Bit(v, i)
                     If name = "PWMD" Then PWMD(i, id) = Bit(v, i) = 1
                     If name = "Overflow" Then Overflow(i, id) = Bit(v, i)
                 Next
             Case "VS Mod"
                 ok = Rd(id, &HFE54, 0, 0, VSBM(0, id))              ' 1 = 80 ns, 0 = 160 ns
-                VSBM(1, id) = IIf(VSBM(0, id) = 1, 80, 160)
+                If ok Then VSBM(1, id) = IIf(VSBM(0, id) = 1, 80, 160)
             Case "DTScale"
                 ok = Rd(id, &HFE66, 1, 0, ADS(id))                  ' dead-time step (ADS + 1) * 5 ns
             Case "DT", "DTThresh", "DTUpdate", "DTAvgT", "Transition Rate"
@@ -94,14 +93,14 @@ Module md_Get_Set
                 ok = Rd(id, &HFE3A, 5, 0, SR_Delay(id))             ' item i = i * 5 ns
             Case "OUT_AB_DTAS", "OUT_CD_DTAS", "SR_12_DTAS"
                 ok = Rd(id, DtasReg(name), 7, 0, v)                 ' slot k = bit k
-                For i = 0 To 7
+                For i = 0 To IIf(ok, 7, -1)
                     If name = "OUT_AB_DTAS" Then OUT_AB_DTAS(i, id) = Bit(v, i)
                     If name = "OUT_CD_DTAS" Then OUT_CD_DTAS(i, id) = Bit(v, i)
                     If name = "SR_12_DTAS" Then SR_12_DTAS(i, id) = Bit(v, i)
                 Next
             Case "Duty Cycle Reading"
                 ok = Rd(id, &HFE58, 4, 0, v)                        ' one-hot 1, 2, 4, 8, 16
-                Duty_cycle_reading(id) = v
+                If ok Then Duty_cycle_reading(id) = v
 
             ' ---- Limits read by Cal_Limits ----
             Case "OVP"
@@ -174,9 +173,9 @@ Module md_Get_Set
                 ok = Rd(id, &HFE11, 7, 0, SIDel(id))                ' 0.04 µs per step
 
             ' ---- Monitoring ----
-            Case "Flags"                                            ' STATUS_BYTE .. STATUS_CML
+            Case "Flags"                                            ' &H78 STATUS_BYTE .. &H7E STATUS_CML
                 For r = 0 To 6
-                    If r = 1 Then ok = Rd(id, &H79, 15, 8, v) Else ok = Rd(id, IIf(r = 0, &H78, &H79 + r), 7, 0, v)
+                    If r = 1 Then ok = Rd(id, &H79, 15, 8, v) Else ok = Rd(id, &H78 + r, 7, 0, v)
                     If Not ok Then Exit For
                     For i = 0 To 7
                         Flags(r, i, id) = Bit(v, 7 - i)
@@ -192,7 +191,7 @@ Module md_Get_Set
                 Next
             Case "First Flag"
                 ok = Rd(id, &HFEA6, 7, 0, v)
-                If ok Then FF(0, id) = Bit(v, 4) + 2 * Bit(v, 5) + 4 * Bit(v, 6) + 8 * Bit(v, 7) : FF(1, id) = v And 15
+                If ok Then FF(0, id) = v >> 4 : FF(1, id) = v And 15
             Case "Readings"
                 ok = Lin11(id, &H88, Read_Val(0, id)) AndAlso Lin11(id, &H89, Read_Val(1, id)) _
                     AndAlso Rd(id, &HFEA9, 15, 0, v) AndAlso Rd(id, &H8B, 15, 0, r) _
@@ -264,7 +263,7 @@ Module md_Get_Set
                 If SwitchFreq_Reg(id) < 0 Then Return False
                 v = Freq_Look(0, SwitchFreq_Reg(id))
                 ok = Wr(id, &H33, 15, 0, v)
-                If ok Then SwitchFreq_Val(id) = Lin(v)
+                If ok Then SwitchFreq_Val(id) = Freq_kHz(id, v)
             Case "Full Bridge"
                 ok = Wr(id, &HFE13, 0, 0, B(Full_Bridge(id)))
             Case "Modulation", "VS Enable"
@@ -393,6 +392,13 @@ Module md_Get_Set
     Private Function Lin(ByVal raw As Integer) As Single
         Dim e, m As Integer
         Return Men_Exp_Val(raw, e, m)
+    End Function
+
+    ' kHz of the listed setting SwitchFreq_Reg (as the presets work it out), or of the register
+    ' code itself (linear11) while the frequency list is not loaded.
+    Private Function Freq_kHz(ByVal id As Integer, ByVal code As Integer) As Single
+        If Freq_Look(2, SwitchFreq_Reg(id)) = 0 Then Return Lin(code)
+        Return SF_Conversion(SwitchFreq_Reg(id), id)
     End Function
 
     ' Boolean-like values (True/-1, CheckState 0/1/2, 1/0) become 1 or 0.

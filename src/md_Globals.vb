@@ -49,7 +49,7 @@ Module md_Globals
 
     ' Per-device conversion inputs.
     Public VS_Nom(63), VF_Nom(63), CS1_Nom(63), CS1C_Nom(63), ACSNS_Nom(63), OVP_Nom(63), Filter_Freq(63) As Single
-    Public HFG, LFG As Single
+    Public HFG As Single = 7.68F, LFG As Single = 20.224F
     Public UVP(63), OVP(63), CS2_OCP(63), CS3_OCP(63), OTP_Thresh(63), LLM(63), DLLM(63), LLMH(63), LLMS(63), ADS(63) As Integer
     Public Board_Conf(2, 63) As Boolean
 
@@ -57,7 +57,7 @@ Module md_Globals
     Public Flags(9, 7, 63), FF(1, 63) As Integer
     Public Read_Val(9, 63) As Single
     Public Read_Nom(9, 0, 63) As Single
-    Public Digit_Read(9) As Integer
+    Public Digit_Read() As Integer = {2, 2, 2, 1, 3, 2, 1, 1, 1, 1}
     Public IPV_Val(63), CS1_Val(63), CS2_Val(63), VS_Val(63) As Single
     Public CS2_Sense(63), UpdateRate(63) As Integer
 
