@@ -48,6 +48,7 @@ Module md_Load_Save
             '----------------------------------------------------------------------
             Add = SR.ReadLine
         Loop
+        SR.Close()
 
         FileName = Application.StartupPath & "\Restricted\Registers\ADP1051.bin"
         Dim NR As New StreamReader(FileName) 'Read file.
@@ -62,6 +63,7 @@ Module md_Load_Save
             CmdReg = CmdReg + 1
             Add = NR.ReadLine
         Loop
+        NR.Close()
     End Sub
     Public Sub Load_SFReg_Map()
         Dim FileName As String
@@ -91,6 +93,7 @@ Module md_Load_Save
             FileNum = FileNum + 1
             Add = SR.ReadLine
         Loop
+        SR.Close()
     End Sub
 
     Public Sub Load_OTWReg_Map()
