@@ -1,5 +1,3 @@
-Imports TotalPhase
-
 ''' <summary>
 ''' Get_Val / Set_Val through the stand-in adapter and chip: a value set and read back returns the
 ''' same value, and the chip's register holds the expected encoding.
@@ -11,22 +9,13 @@ Public Class GetSetTests
         Place_Data_Files()                              ' Load_Reg_Map reads them beside the host
         Dim ports(7) As UShort
         Environment.SetEnvironmentVariable("AARDVARK_STUB", "1")
-        AardvarkApi.aa_find_devices(16, ports)          ' rebuilds the chip with all registers 0
-        Device_Address(Id, 0) = AardvarkApi.aa_open(ports(0))
+        TotalPhase.AardvarkApi.aa_find_devices(16, ports)          ' rebuilds the chip with all registers 0
+        Device_Address(Id, 0) = TotalPhase.AardvarkApi.aa_open(ports(0))
         Device_Address(Id, 2) = &H70
         Simulation_Mode = False
         Scan = False
         Load_Reg_Map()
     End Sub
-
-    ''' <summary>Reads a register straight from the chip, low byte first.</summary>
-    Private Function Chip(ByVal reg As Integer, ByVal bytes As Integer) As Integer
-        Dim ptr() As Byte = If(reg > 255, New Byte() {&HFE, CByte(reg And 255)}, New Byte() {CByte(reg)})
-        Dim buf(15) As Byte
-        AardvarkApi.aa_i2c_write(CInt(Device_Address(Id, 0)), &H70, AardvarkI2cFlags.AA_I2C_NO_STOP, CUShort(ptr.Length), ptr)
-        AardvarkApi.aa_i2c_read(CInt(Device_Address(Id, 0)), &H70, AardvarkI2cFlags.AA_I2C_NO_FLAGS, CUShort(bytes), buf)
-        Return buf(0) + 256 * If(bytes > 1, buf(1), 0)
-    End Function
 
     <Fact>
     Public Sub Load_Reg_Map_fills_Reg_and_Board_Name_from_the_shipped_files()

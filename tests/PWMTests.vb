@@ -1,28 +1,13 @@
-Imports System.IO
-Imports TotalPhase
-
 ''' <summary>
 ''' The PWM and SR settings windows on the stand-in chip, which starts at 250 kHz with OUTA rising
 ''' at 1.28 us and falling at 2.56 us.
 ''' </summary>
 Public Class PWMTests
     Implements IDisposable
-    Private ReadOnly _regs As String = Path.GetTempFileName()
-    Private ReadOnly _kept As New Dictionary(Of String, Byte())   ' files beside the host before the test
-    Private _placed As String                                      ' folder this test created beside the host
+    Private ReadOnly _regs As String = IO.Path.GetTempFileName()
 
     Public Sub New()
-        ' The register files are read beside the running executable, the test host under dotnet
-        ' test: the shipped ones are put there for the test and what was there is put back after.
-        Dim target As String = Path.Combine(Application.StartupPath, "Restricted", "Registers")
-        If Not Directory.Exists(target) Then _placed = If(Directory.Exists(Path.GetDirectoryName(target)), target, Path.GetDirectoryName(target))
-        Directory.CreateDirectory(target)
-        For Each f As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Restricted", "Registers"))
-            Dim dest As String = Path.Combine(target, Path.GetFileName(f))
-            _kept(dest) = If(File.Exists(dest), File.ReadAllBytes(dest), Nothing)
-            File.Copy(f, dest, True)
-        Next
-        File.WriteAllText(_regs, "33=00FA" & vbLf & "FE3E=10" & vbLf & "FE3F=20" & vbLf & "FE3C=40" & vbLf)
+        IO.File.WriteAllText(_regs, "33=00FA" & vbLf & "FE3E=10" & vbLf & "FE3F=20" & vbLf & "FE3C=40" & vbLf)
         Environment.SetEnvironmentVariable("AARDVARK_STUB_REGS", _regs)
         Connect()
     End Sub
@@ -30,21 +15,8 @@ Public Class PWMTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Close_Windows()
         Environment.SetEnvironmentVariable("AARDVARK_STUB_REGS", Nothing)
-        File.Delete(_regs)
-        For Each kept As KeyValuePair(Of String, Byte()) In _kept
-            If kept.Value Is Nothing Then File.Delete(kept.Key) Else File.WriteAllBytes(kept.Key, kept.Value)
-        Next
-        If _placed IsNot Nothing Then Directory.Delete(_placed, True)
+        IO.File.Delete(_regs)
     End Sub
-
-    ''' <summary>Reads a register straight from the chip, low byte first.</summary>
-    Private Function Chip(ByVal reg As Integer, ByVal bytes As Integer) As Integer
-        Dim ptr() As Byte = If(reg > 255, New Byte() {&HFE, CByte(reg And 255)}, New Byte() {CByte(reg)})
-        Dim buf(15) As Byte
-        AardvarkApi.aa_i2c_write(CInt(Device_Address(0, 0)), &H70, AardvarkI2cFlags.AA_I2C_NO_STOP, CUShort(ptr.Length), ptr)
-        AardvarkApi.aa_i2c_read(CInt(Device_Address(0, 0)), &H70, AardvarkI2cFlags.AA_I2C_NO_FLAGS, CUShort(bytes), buf)
-        Return buf(0) + 256 * If(bytes > 1, buf(1), 0)
-    End Function
 
     Private Function Open(Of T As Form)(ByVal page As String) As T
         MyProject.Forms.frm_Main.Show()

@@ -1,39 +1,13 @@
-Imports System.IO
-
 ''' <summary>
 ''' Startup, the scan window, the window navigator and the I2C spy, through the program's own
 ''' windows with the stand-in adapter.
 ''' </summary>
 Public Class StartupTests
-    Implements IDisposable
-    Private _placed As New List(Of String)              ' files and folders this test put beside the host
 
     Public Sub New()
-        ' The program reads its data files beside the running executable, which under dotnet test
-        ' is the test host: they are put there for the test and removed afterwards.
-        Dim from As String = AppDomain.CurrentDomain.BaseDirectory
-        Dim files As New List(Of String)(Directory.GetFiles(Path.Combine(from, "Restricted"), "*", SearchOption.AllDirectories))
-        files.Add(Path.Combine(from, "Simulation.51s"))
-        For Each f As String In files
-            Dim target As String = Path.Combine(Application.StartupPath, f.Substring(from.Length).TrimStart("/"c, "\"c))
-            Dim top As String = Path.GetDirectoryName(target)
-            If Not Directory.Exists(top) Then
-                Do Until Directory.Exists(Path.GetDirectoryName(top)) : top = Path.GetDirectoryName(top) : Loop
-                _placed.Add(top)
-                Directory.CreateDirectory(Path.GetDirectoryName(target))
-            End If
-            If Not File.Exists(target) Then _placed.Add(target)
-            If Not _placed.Contains(target) AndAlso File.ReadAllText(target) = File.ReadAllText(f) Then Continue For
-            File.Copy(f, target, True)
-        Next
+        Place_Data_Files()
         MyProject.Forms.frm_Main.Show()
         Application.DoEvents()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each p As String In _placed
-            If File.Exists(p) Then File.Delete(p) Else If Directory.Exists(p) Then Directory.Delete(p, True)
-        Next
     End Sub
 
     <Fact>

@@ -29,10 +29,20 @@ Module TestSupport
         For Each file As String In IO.Directory.GetFiles(IO.Path.Combine(source, "Restricted"), "*", IO.SearchOption.AllDirectories).Concat({IO.Path.Combine(source, "Simulation.51s")})
             If Not IO.File.Exists(file) Then Continue For
             Dim target As String = IO.Path.Combine(Application.StartupPath, file.Substring(source.Length).TrimStart("/"c))
+            If IO.File.Exists(target) AndAlso IO.File.ReadAllText(target) = IO.File.ReadAllText(file) Then Continue For
             IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(target))
             IO.File.Copy(file, target, True)
         Next
     End Sub
+
+    ''' <summary>Reads a register of device 0 straight from the stand-in chip, low byte first.</summary>
+    Public Function Chip(ByVal reg As Integer, ByVal bytes As Integer) As Integer
+        Dim ptr() As Byte = If(reg > 255, New Byte() {&HFE, CByte(reg And 255)}, New Byte() {CByte(reg)})
+        Dim buf(15) As Byte
+        TotalPhase.AardvarkApi.aa_i2c_write(CInt(Device_Address(0, 0)), CUShort(Device_Address(0, 2)), TotalPhase.AardvarkI2cFlags.AA_I2C_NO_STOP, CUShort(ptr.Length), ptr)
+        TotalPhase.AardvarkApi.aa_i2c_read(CInt(Device_Address(0, 0)), CUShort(Device_Address(0, 2)), TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, CUShort(bytes), buf)
+        Return buf(0) + 256 * If(bytes > 1, buf(1), 0)
+    End Function
 
     ''' <summary>Closes every device window, leaving the fixed panels.</summary>
     Public Sub Close_Windows()
