@@ -152,6 +152,9 @@ Public Class frm_Tools
 
     Private Sub frm_Tools_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        ' The save and load dialogs open in this folder of the user's documents.
+        IO.Directory.CreateDirectory(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\DortaTor Inc\ADP1051")
+
         ' The first toggle on load uses whatever File_Detail holds at that moment.
         file_details()
 
@@ -287,7 +290,7 @@ Public Class frm_Tools
                                                 Environment.NewLine & "Unlock the part before loading new settings", "Chip Password", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
         Else
 
-            SaveBoard.InitialDirectory = Application.StartupPath & "\\DortaTor Inc\ADP1051"
+            SaveBoard.InitialDirectory = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\DortaTor Inc\ADP1051"
             SaveBoard.FileName = ""
 
             SaveBoard.Filter = "Hex File |*.hex"

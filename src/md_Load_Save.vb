@@ -126,6 +126,7 @@ Module md_Load_Save
             FileNum = FileNum + 1
             Add = SR.ReadLine
         Loop
+        SR.Close()
     End Sub
 
 #End Region
@@ -304,7 +305,7 @@ Module md_Load_Save
                 End If
             End If
             If Simulation_Mode = False Then
-                fv = Split(FileName, "Contoso Power\ADP1051\")
+                fv = Split(FileName, "DortaTor Inc\ADP1051\")
                 ' If the folder text is absent, Split returns the whole path and the full name is
                 ' shown. Otherwise only the part after it is shown.
                 If fv(0) = FileName Then
@@ -729,11 +730,12 @@ Module md_Load_Save
         I = 0
 
         ' Only entries 0 to 31 go into the record, because its length byte 63h = 99 = 3 preamble
-        ' bytes + 32 × 3. Entries 32 and 33 are not exported.
+        ' bytes + 32 × 3. Entries 32 and 33 are not exported. Each entry's bytes are in the order
+        ' Save_Board_EEPROM writes them to page B3 and Load_Board_EEPROM reads them back.
         Do Until I = 32
             Mant_Exp("ME", Board(I, id), man, exp, sign)
             sum = sum + man + exp + sign
-            Preamble = Preamble & rHex(man) & rHex(exp) & rHex(sign)
+            Preamble = Preamble & rHex(exp) & rHex(man) & rHex(sign)
             I = I + 1
         Loop
         sum = 256 - sum

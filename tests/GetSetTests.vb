@@ -6,15 +6,7 @@ Public Class GetSetTests
     Private Const Id As Integer = 0
 
     Public Sub New()
-        Place_Data_Files()                              ' Load_Reg_Map reads them beside the host
-        Dim ports(7) As UShort
-        Environment.SetEnvironmentVariable("AARDVARK_STUB", "1")
-        TotalPhase.AardvarkApi.aa_find_devices(16, ports)          ' rebuilds the chip with all registers 0
-        Device_Address(Id, 0) = TotalPhase.AardvarkApi.aa_open(ports(0))
-        Device_Address(Id, 2) = &H70
-        Simulation_Mode = False
-        Scan = False
-        Load_Reg_Map()
+        Attach_Chip()
     End Sub
 
     <Fact>

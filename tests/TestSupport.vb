@@ -35,6 +35,23 @@ Module TestSupport
         Next
     End Sub
 
+    ''' <summary>
+    ''' A fresh stand-in chip at 70h as device 0, without the windows: the register map loaded and
+    ''' traffic allowed.
+    ''' </summary>
+    Public Sub Attach_Chip()
+        Place_Data_Files()
+        Dim ports(7) As UShort
+        Environment.SetEnvironmentVariable("AARDVARK_STUB", "1")
+        TotalPhase.AardvarkApi.aa_find_devices(16, ports)
+        Device_Address(0, 0) = TotalPhase.AardvarkApi.aa_open(ports(0))
+        Device_Address(0, 2) = &H70
+        Global_ID = 0
+        Simulation_Mode = False
+        Scan = False
+        Load_Reg_Map()
+    End Sub
+
     ''' <summary>Reads a register of device 0 straight from the stand-in chip, low byte first.</summary>
     Public Function Chip(ByVal reg As Integer, ByVal bytes As Integer) As Integer
         Dim ptr() As Byte = If(reg > 255, New Byte() {&HFE, CByte(reg And 255)}, New Byte() {CByte(reg)})
