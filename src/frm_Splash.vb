@@ -9,6 +9,9 @@ Public Class frm_Splash
         Load_SFReg_Map()
         Load_OTWReg_Map()
         GUI_Layout("Startup")
+        ' Under Mono the tools bar selected there stays behind the dashboard until the main window
+        ' is up, so it is brought forward then.
+        frm_Tools.BeginInvoke(New MethodInvoker(AddressOf frm_Tools.BringToFront))
         ' The first settings load is the one whose Cancel closes the program (Load_Settings).
         First_Board = True
         frm_Devices.Show()

@@ -235,7 +235,7 @@ Module md_Aardvark_RALDAREN
         If Simulation_Mode = False Then
             Call Get_Val("Write Protect N", Global_ID)
             Call Get_Val("Chip Password Flag", Global_ID)
-            ' The part counts as unlocked, and opens in Monitor, when the password flag is 0 or
+            ' The part counts as locked, and opens in Monitor, when the password flag is 0 or
             ' write protect is nonzero. Otherwise it opens in Setup.
             If Chip_Password(1, Global_ID) = 0 Or Not (W_Protect(Global_ID) = 0) Then
                 Part_Lock(Global_ID) = 0
