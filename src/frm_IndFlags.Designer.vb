@@ -610,7 +610,7 @@ Partial Class frm_IndFlags
         Me.lbl_CFF.ForeColor = System.Drawing.Color.Black
         Me.lbl_CFF.Location = New System.Drawing.Point(31, 465)
         Me.lbl_CFF.Name = "lbl_CFF"
-        Me.lbl_CFF.Size = New System.Drawing.Size(106, 13)
+        Me.lbl_CFF.Size = New System.Drawing.Size(106, 16)
         Me.lbl_CFF.TabIndex = 135
         Me.lbl_CFF.Text = "Current : CS3 OCP"
         Me.lbl_CFF.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -622,7 +622,7 @@ Partial Class frm_IndFlags
         Me.lbl_PFF.ForeColor = System.Drawing.Color.Black
         Me.lbl_PFF.Location = New System.Drawing.Point(31, 446)
         Me.lbl_PFF.Name = "lbl_PFF"
-        Me.lbl_PFF.Size = New System.Drawing.Size(106, 13)
+        Me.lbl_PFF.Size = New System.Drawing.Size(106, 16)
         Me.lbl_PFF.TabIndex = 136
         Me.lbl_PFF.Text = "Previous : CS3 OCP"
         Me.lbl_PFF.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
