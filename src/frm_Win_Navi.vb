@@ -14,7 +14,7 @@ Public Class frm_Win_Navi
 
     Private Sub lst_Win_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_Win.Click
         For Each child As Form In frm_Main.MdiChildren
-            If child.Text = lst_Win.Text Then child.Select()
+            If child.Text = lst_Win.Text Then child.Activate()
         Next
     End Sub
 End Class
