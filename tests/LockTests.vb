@@ -3,10 +3,6 @@
 ''' </summary>
 Public Class LockTests
 
-    Public Sub New()
-        MyProject.Forms.frm_Main.Show()
-    End Sub
-
     Private Function Window_Captioned(ByVal caption As String) As Form
         Return MyProject.Forms.frm_Main.MdiChildren.Where(Function(f) f.Text = caption).SingleOrDefault()
     End Function

@@ -14,7 +14,6 @@ Public Class MonitorTests
                              "78=20" & vbLf & "FEA1=02" & vbLf & "FEA4=01" & vbLf & "FEA6=41" & vbLf &
                              "88=F030" & vbLf & "8B=1400" & vbLf)
         Environment.SetEnvironmentVariable("AARDVARK_STUB_REGS", _regs)
-        MyProject.Forms.frm_Main.Show()
         Connect()
     End Sub
 

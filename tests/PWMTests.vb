@@ -19,7 +19,6 @@ Public Class PWMTests
     End Sub
 
     Private Function Open(Of T As Form)(ByVal page As String) As T
-        MyProject.Forms.frm_Main.Show()
         Open_Window(page, 0)
         Application.DoEvents()
         Return MyProject.Forms.frm_Main.MdiChildren.OfType(Of T)().Single()

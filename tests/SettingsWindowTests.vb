@@ -5,7 +5,6 @@
 Public Class SettingsWindowTests
     Implements IDisposable
     Public Sub New()
-        MyProject.Forms.frm_Main.Show()
         Connect()
     End Sub
 

@@ -6,7 +6,7 @@ Module TestSupport
 
     Public Sub Connect(Optional ByVal devices As String = "1")
         Environment.SetEnvironmentVariable("AARDVARK_STUB", devices)
-        Place_Data_Files()
+        Start_Program()
         Close_Windows()
         Load_Reg_Map()
         Load_SFReg_Map()
@@ -17,6 +17,17 @@ Module TestSupport
         Global_ID = 0
         Add_Devices()
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the main window, whose first showing runs the startup chain up to the scan window,
+    ''' and hides the scan window as its Connect does, so that no later scan replaces the chips.
+    ''' </summary>
+    Private Sub Start_Program()
+        Place_Data_Files()
+        MyProject.Forms.frm_Main.Show()
+        Application.DoEvents()
+        MyProject.Forms.frm_Devices.Hide()
     End Sub
 
     ''' <summary>
@@ -40,7 +51,7 @@ Module TestSupport
     ''' traffic allowed.
     ''' </summary>
     Public Sub Attach_Chip()
-        Place_Data_Files()
+        Start_Program()
         Dim ports(7) As UShort
         Environment.SetEnvironmentVariable("AARDVARK_STUB", "1")
         TotalPhase.AardvarkApi.aa_find_devices(16, ports)

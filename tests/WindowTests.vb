@@ -4,10 +4,6 @@
 ''' </summary>
 Public Class WindowTests
 
-    Public Sub New()
-        MyProject.Forms.frm_Main.Show()
-    End Sub
-
     Private Function Windows_Captioned(ByVal caption As String) As List(Of Form)
         Return MyProject.Forms.frm_Main.MdiChildren.Where(Function(f) f.Text = caption).ToList()
     End Function
