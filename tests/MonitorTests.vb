@@ -4,23 +4,18 @@
 ''' </summary>
 Public Class MonitorTests
     Implements IDisposable
-    Private ReadOnly _regs As String = IO.Path.GetTempFileName()
 
     Public Sub New()
         ' Monitor: VF 1024, VS 1296, CS1 1296 codes, READ_IOUT 20 A. Flags: STATUS_BYTE VOUT OV,
         ' flag register 2 OT, latched flag register 2 OTW, first flag previous OVP / current CS1 OCP.
         ' Readings: READ_VIN 12 V (linear11), READ_VOUT 5 V (linear16).
-        IO.File.WriteAllText(_regs, "FEAC=0400" & vbLf & "FEAA=0510" & vbLf & "FEA7=0510" & vbLf & "8C=F050" & vbLf &
+        Connect(registers:="FEAC=0400" & vbLf & "FEAA=0510" & vbLf & "FEA7=0510" & vbLf & "8C=F050" & vbLf &
                              "78=20" & vbLf & "FEA1=02" & vbLf & "FEA4=01" & vbLf & "FEA6=41" & vbLf &
                              "88=F030" & vbLf & "8B=1400" & vbLf)
-        Environment.SetEnvironmentVariable("AARDVARK_STUB_REGS", _regs)
-        Connect()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Close_Windows()
-        Environment.SetEnvironmentVariable("AARDVARK_STUB_REGS", Nothing)
-        IO.File.Delete(_regs)
     End Sub
 
     ''' <summary>Lets the active window's timer poll the chip.</summary>

@@ -4,18 +4,13 @@
 ''' </summary>
 Public Class PWMTests
     Implements IDisposable
-    Private ReadOnly _regs As String = IO.Path.GetTempFileName()
 
     Public Sub New()
-        IO.File.WriteAllText(_regs, "33=00FA" & vbLf & "FE3E=10" & vbLf & "FE3F=20" & vbLf & "FE3C=40" & vbLf)
-        Environment.SetEnvironmentVariable("AARDVARK_STUB_REGS", _regs)
-        Connect()
+        Connect(registers:="33=00FA" & vbLf & "FE3E=10" & vbLf & "FE3F=20" & vbLf & "FE3C=40" & vbLf)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Close_Windows()
-        Environment.SetEnvironmentVariable("AARDVARK_STUB_REGS", Nothing)
-        IO.File.Delete(_regs)
     End Sub
 
     Private Function Open(Of T As Form)(ByVal page As String) As T

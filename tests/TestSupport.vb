@@ -4,8 +4,16 @@
 ''' </summary>
 Module TestSupport
 
-    Public Sub Connect(Optional ByVal devices As String = "1")
+    ''' <param name="registers">The chips' start values, as the stand-in's register file holds
+    ''' them (a `code=value` line each); none starts every register at 0.</param>
+    Public Sub Connect(Optional ByVal devices As String = "1", Optional ByVal registers As String = Nothing)
         Environment.SetEnvironmentVariable("AARDVARK_STUB", devices)
+        Dim file As String = Nothing
+        If registers IsNot Nothing Then
+            file = IO.Path.Combine(IO.Path.GetTempPath(), "ADP1051.Tests.regs")
+            IO.File.WriteAllText(file, registers)
+        End If
+        Environment.SetEnvironmentVariable("AARDVARK_STUB_REGS", file)
         Start_Program()
         Close_Windows()
         Load_Reg_Map()
@@ -54,6 +62,7 @@ Module TestSupport
         Start_Program()
         Dim ports(7) As UShort
         Environment.SetEnvironmentVariable("AARDVARK_STUB", "1")
+        Environment.SetEnvironmentVariable("AARDVARK_STUB_REGS", Nothing)
         TotalPhase.AardvarkApi.aa_find_devices(16, ports)
         Device_Address(0, 0) = TotalPhase.AardvarkApi.aa_open(ports(0))
         Device_Address(0, 2) = &H70
