@@ -541,6 +541,7 @@ Module md_Load_Save
         ' There is no prompt when the file lies outside the startup folder (Split leaves the whole
         ' name) or is already the default.
         If defpath(0) <> FileName Then
+            defpath(1) = Replace(defpath(1), "/", "\")
             If defpath(1) <> file_ver Then
                 If MsgBox("Do you want to set this file as your default initialization file?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     ' The path is stored relative, in the form Load_Default_Board appends to the

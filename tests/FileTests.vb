@@ -67,6 +67,24 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub A_board_file_saved_as_the_default_is_the_one_the_next_start_loads()
+        Dim nr As String = IO.Path.Combine(Application.StartupPath, "Restricted", "Board", "1051.nr")
+        Dim folder As String = IO.Path.Combine(Application.StartupPath, "Board Settings")
+        Dim original As String = IO.File.ReadAllText(nr)
+        Try
+            IO.Directory.CreateDirectory(folder)
+            Answering(Sub() Save_Board(IO.Path.Combine(folder, "Tests.51b"), Id))
+            Board(4, Id) = 3
+            Load_Default_Board(Id)
+            Assert.Equal(12.5, Board(4, Id))
+            Assert.Equal("Tests.51b", MyProject.Forms.frm_Tools.lblbf.Text)
+        Finally
+            IO.File.WriteAllText(nr, original)
+            IO.Directory.Delete(folder, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub The_hex_file_holds_the_registers_and_the_board_page()
         Save_Hex(_file, Id)
         Dim lines() As String = IO.File.ReadAllLines(_file)
@@ -90,20 +108,9 @@ Public Class FileTests
     <Fact>
     Public Sub A_load_is_refused_while_the_part_is_locked()
         Dim tools As frm_Tools = MyProject.Forms.frm_Tools
-        Dim seen As String = ""
-        Dim closer As New Timer With {.Interval = 300}
-        AddHandler closer.Tick, Sub()
-                                    Dim shown As Form = Nothing
-                                    For Each f As Form In Application.OpenForms
-                                        If f.Modal Then shown = f
-                                    Next
-                                    If shown IsNot Nothing Then seen &= shown.Text & ";" : shown.Close()
-                                End Sub
         Part_Lock(Id) = 0
         tools.Show()
-        closer.Start()
-        tools.btn_Load.PerformClick()
-        closer.Stop()
+        Dim seen As String = Answering(Sub() tools.btn_Load.PerformClick())
         tools.Hide()
         Assert.Equal("Chip Password;", seen)                    ' the message, no file dialog
         Assert.Equal(0, Chip(&HFE61))                           ' and no "Go All"

@@ -81,6 +81,26 @@ Module TestSupport
         Return buf(0) + 256 * If(bytes > 1, buf(1), 0)
     End Function
 
+    ''' <summary>
+    ''' Runs a step that shows modal windows, answering each as a user would: Yes where it offers
+    ''' Yes, else closing it. Gives the captions of the windows answered, each followed by ";".
+    ''' </summary>
+    Public Function Answering(ByVal steps As Action) As String
+        Dim seen As String = ""
+        Dim answer As New Timer With {.Interval = 300}
+        AddHandler answer.Tick, Sub()
+                                    For Each shown As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
+                                        seen &= shown.Text & ";"
+                                        Dim yes As Button = shown.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                                        If yes IsNot Nothing Then yes.PerformClick() Else shown.Close()
+                                    Next
+                                End Sub
+        answer.Start()
+        steps()
+        answer.Stop()
+        Return seen
+    End Function
+
     ''' <summary>Closes every device window, leaving the fixed panels.</summary>
     Public Sub Close_Windows()
         For Each child As Form In MyProject.Forms.frm_Main.MdiChildren
