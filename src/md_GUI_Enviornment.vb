@@ -106,11 +106,11 @@ Module md_GUI_Enviornment
             ' caption is the only key used to detect an existing window.
             obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Flags and Readings"
             ' The loop does not stop at the first match, so every child with this caption is
-            ' selected.
+            ' activated.
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             ' A new window is created only when no child already has this caption.
@@ -141,7 +141,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -162,12 +162,12 @@ Module md_GUI_Enviornment
 
          Case "Temp Setup"
             ' Same caption as "Setup". If frm_Setup_Main is already open for this device, it is
-            ' selected instead of creating frm_Board_Setup.
+            ' activated instead of creating frm_Board_Setup.
             obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Setup"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -189,7 +189,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -211,7 +211,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -233,7 +233,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -257,7 +257,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -282,7 +282,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -306,7 +306,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -330,7 +330,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -352,7 +352,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -377,7 +377,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -401,7 +401,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -424,7 +424,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -447,7 +447,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -470,7 +470,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -495,7 +495,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -520,7 +520,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -547,7 +547,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -572,7 +572,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -597,7 +597,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -620,7 +620,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -643,7 +643,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -666,7 +666,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -689,7 +689,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -712,7 +712,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -735,7 +735,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -759,7 +759,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
-                  obj.Select()
+                  obj.Activate()
                End If
             Next
             If Not is_open Then
@@ -783,7 +783,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                 If obj.Text = obj_name Then
                     is_open = True
-                    obj.Select()
+                    obj.Activate()
                 End If
             Next
             If Not is_open Then
@@ -805,7 +805,7 @@ Module md_GUI_Enviornment
             For Each obj As Form In frm_Main.MdiChildren
                 If obj.Text = obj_name Then
                     is_open = True
-                    obj.Select()
+                    obj.Activate()
                 End If
             Next
             If Not is_open Then

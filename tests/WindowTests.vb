@@ -33,6 +33,20 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub A_window_opened_again_becomes_the_active_one_for_its_device()
+        Connect("2")
+        Open_Window("Registers", 0)
+        Open_Window("Registers", 1)
+        Open_Window("Registers", 0)
+        Application.DoEvents()
+        Assert.Equal(0, Selected_ID)
+        Open_Window("Registers", 1)
+        Application.DoEvents()
+        Assert.Equal(1, Selected_ID)
+        Close_Windows()
+    End Sub
+
+    <Fact>
     Public Sub Register_Map_writes_a_value_and_reads_it_back()
         Connect()
         Open_Window("Registers", 0)
