@@ -17,7 +17,8 @@
 ' bytes FE xx, is keyed &HFExx). A write is [pointer byte(s), data bytes low byte first] and is
 ' stored as sent; a write of only the pointer sets the pointer for the next read. A read returns
 ' the stored bytes of the pointed register, low byte first, zero-padded. Besides that:
-'   &HAD   IC_DEVICE_ID always reads &H4151 (bytes &H51, &H41).
+'   &HAD   IC_DEVICE_ID reads &H4151 (an ADP1051) unless a start value sets it: "AD=4150" makes
+'          the chip an ADP1050.
 '   &HD7   CHIP_PASSWORD (word). Writing the stored password (start &HFFFF) unlocks the part;
 '          any other value locks it. The stored password written while the part is already
 '          unlocked arms a change: the next other value written becomes the password (the part
@@ -227,6 +228,7 @@ Namespace TotalPhase
             For Each pair As KeyValuePair(Of Integer, Integer) In startValues
                 _registers(pair.Key) = BitConverter.GetBytes(pair.Value)
             Next
+            If Not _registers.ContainsKey(IC_DEVICE_ID) Then _registers(IC_DEVICE_ID) = New Byte() {&H51, &H41}
             _unlocked = (RegisterValue(FLAG_REGISTER) And 1) <> 0
             For page As Integer = 0 To 15
                 _eeprom(page) = New Byte(PAGE_SIZE - 1) {}
@@ -266,8 +268,6 @@ Namespace TotalPhase
             Dim reply As Byte()
             If _pointer >= &HB0 AndAlso _pointer <= &HBF Then
                 reply = BlockRead(_pointer And 15)
-            ElseIf _pointer = IC_DEVICE_ID Then
-                reply = New Byte() {&H51, &H41}
             ElseIf _pointer = FLAG_REGISTER Then
                 Dim flags As Integer = RegisterValue(FLAG_REGISTER) And Not 1
                 If _unlocked Then flags = flags Or 1

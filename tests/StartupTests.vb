@@ -40,6 +40,17 @@ Public Class StartupTests
     End Sub
 
     <Fact>
+    Public Sub A_chip_whose_ID_reads_4150h_is_scanned_as_an_ADP1050()
+        Try
+            Connect("1", "AD=4150")
+            Assert.Equal("ADP1050", Dev_Type)
+            Assert.Equal("ADP1050", MyProject.Forms.frm_Tools.lblrf.Text)
+        Finally
+            Dev_Type = "ADP1051"
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub With_no_adapter_Connect_gives_simulation_mode_with_the_simulation_settings()
         Close_Windows()
         Load_Reg_Map()
