@@ -754,7 +754,7 @@ Module md_GUI_Enviornment
 
          Case "Indicators2"
 
-            ' Same caption as "Indicators": an already open frm_IndFlags is selected instead.
+            ' Same caption as "Indicators": an already open frm_IndFlags is activated instead.
             obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Flags and Readings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
