@@ -6,7 +6,8 @@ Public Class frm_EEPROM
     Dim p As Integer = 2
 
     Private Sub txbx_Input_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txbx_Input.TextChanged
-        ' Empty text leaves buffer and list unchanged, so Clear zeroes them itself.
+        ' Empty text, as left by Clear or by deleting every character, zeroes buffer and list
+        ' through Clear.
         If txbx_Input.Text <> "" Then
             lbl_char.Text = Str(512 - txbx_Input.TextLength) + " Characters left"
             Dim Text As String = txbx_Input.Text
@@ -27,6 +28,8 @@ Public Class frm_EEPROM
                 lvitm = lv_dec.Items.Add(CStr(i - 1))
                 lvitm.SubItems.Add(CStr(data))
             Next
+        Else
+            btn_Reset_Click(sender, e)
         End If
     End Sub
 

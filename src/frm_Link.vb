@@ -92,7 +92,7 @@ Partial Public Class frm_Link
                 lbl_SingleDevAdd.Top = 24
                 cmb_MultiDev.Top = 112
                 ' Each entry shows column 3 and then column 2 in hex of a Device_Address row.
-                lbl_SingleDevAdd.Text = ".." & Str(Device_Address(0, 3)) & " -" & Str(Hex(Device_Address(0, 2))) & " h"
+                lbl_SingleDevAdd.Text = ".." & Str(Device_Address(0, 3)) & " - " & Hex(Device_Address(0, 2)) & " h"
             Else
                 swf_Link.GotoFrame(2)
                 lbl_SimMd.Top = 220
@@ -103,7 +103,7 @@ Partial Public Class frm_Link
                 ' that becomes Global_ID on selection.
                 For i = 0 To Num_Dev - 1
 
-                    cmb_MultiDev.Items.Insert(j, ".." & Str(Device_Address(i, 3)) & " -" & Str(Hex(Device_Address(i, 2))) & " h")
+                    cmb_MultiDev.Items.Insert(j, ".." & Str(Device_Address(i, 3)) & " - " & Hex(Device_Address(i, 2)) & " h")
                     j = j + 1
                 Next
                 cmb_MultiDev.Text = cmb_MultiDev.Items(0)

@@ -13,8 +13,8 @@ Public Class frm_Monitor_Main
         ' Outside simulation, setup runs only when the device is not write-protected and
         ' Chip_Password returns 1.
         If Simulation_Mode = False Then
-            If W_Protect(Global_ID) = False Then
-                If Chip_Password(1, Global_ID) = 1 Then
+            If W_Protect(Me.Name) = False Then
+                If Chip_Password(1, Me.Name) = 1 Then
                     Form_Setup()
                 End If
             End If

@@ -53,12 +53,15 @@ Public Class frm_Pwd
                 txb_num.Left = (Me.Width - txb_num.Width) / 2
                 lbl_warn.Visible = False
             Case "enter"
+                ' Enter with no digit is ignored.
+                If txb_num.Text = "" Then Exit Select
                 Chip_Password(0, Me.Name) = CInt("&H" & Replace(txb_num.Text, " ", ""))
-                ' The stored password is updated only while Remember is on.
-                If Board(32, Me.Name) = 1 Then Board(33, Me.Name) = Chip_Password(0, Me.Name)
                 Call Set_Val("Chip Password", Me.Name)
                 Call Get_Val("Chip Password Flag", Me.Name)
                 If Chip_Password(1, Me.Name) = 1 Then
+                    ' The stored password is updated only while Remember is on, and only with one
+                    ' the chip accepted.
+                    If Board(32, Me.Name) = 1 Then Board(33, Me.Name) = Chip_Password(0, Me.Name)
                     lbl_warn.Visible = False
                     frm_Win_Navi.Del_Win(Me.Text)
                     Me.Close()

@@ -53,27 +53,29 @@ Public Class frm_Reset
                 txb_num.Left = (Me.Width - txb_num.Width) / 2
                 lbl_warn.Visible = False
             Case "enter"
+                ' Enter with no digit is ignored at either step, so nothing is sent.
+                If txb_num.Text = "" Then Exit Select
                 If temp_case = 0 Then
                     ' Spaces are stripped and the four digits are read as hex, so the display "1 2
                     ' A B" becomes &H12AB (4779).
                     Chip_Password(0, CInt(Me.Name)) = CInt("&H" & Replace(txb_num.Text, " ", ""))
-                    Set_Val("Chip Password", Global_ID)
-                    Get_Val("Chip Password Flag", Global_ID)
-                    If Chip_Password(1, Global_ID) = 1 Then
+                    Set_Val("Chip Password", CInt(Me.Name))
+                    Get_Val("Chip Password Flag", CInt(Me.Name))
+                    If Chip_Password(1, CInt(Me.Name)) = 1 Then
                         ' After a successful check the stored value is moved off the entered one
                         ' while staying within 16 bits: &H12AB becomes &H12AC, but &HFFFF becomes
                         ' &HFFFE.
-                        If Chip_Password(0, Global_ID) = &HFFFF Then
-                            Chip_Password(0, Global_ID) = &HFFFE
+                        If Chip_Password(0, CInt(Me.Name)) = &HFFFF Then
+                            Chip_Password(0, CInt(Me.Name)) = &HFFFE
                         Else
-                            Chip_Password(0, Global_ID) = Chip_Password(0, Global_ID) + 1
+                            Chip_Password(0, CInt(Me.Name)) = Chip_Password(0, CInt(Me.Name)) + 1
                         End If
                         lbl_warn.Visible = False
                         temp_case = 1
                         temp_pwd = CInt("&H" & Replace(txb_num.Text, " ", ""))
                         txb_num.Text = ""
                         lbl_name.Text = "Enter New Chip Password"
-                        Get_Val("Chip Password Flag", Global_ID)
+                        Get_Val("Chip Password Flag", CInt(Me.Name))
                     Else
                         lbl_warn.Visible = True
                     End If
@@ -81,9 +83,9 @@ Public Class frm_Reset
                     ' The old password is sent first, then the new one, both through "Change
                     ' Password"; this order must be kept.
                     Chip_Password(0, CInt(Me.Name)) = temp_pwd
-                    Set_Val("Change Password", Global_ID)
+                    Set_Val("Change Password", CInt(Me.Name))
                     Chip_Password(0, CInt(Me.Name)) = CInt("&H" & Replace(txb_num.Text, " ", ""))
-                    Set_Val("Change Password", Global_ID)
+                    Set_Val("Change Password", CInt(Me.Name))
                     frm_Win_Navi.Del_Win(Me.Text)
                     Me.Close()
                 End If

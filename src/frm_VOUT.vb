@@ -57,15 +57,6 @@ Partial Public Class frm_VOUT
         If Get_Val("VOUT_TRIM", Me.Name) = False Then Exit Sub
 
 
-        If VOUT_TRIM(Me.Name) < 0 Then
-            swf_VOUT.SetVariable("ll_0", V_2_Y(0))
-        Else
-            ' Maps trim onto a 415-unit span ending at 479. Trim 6 with max 12 gives 479 - 208 =
-            ' 271. This uses the trim as read, before the clamp below.
-            swf_VOUT.SetVariable("ll_0", 479 - Math.Ceiling((VOUT_TRIM(Me.Name) / VOUT_Max(Me.Name)) * 415))
-        End If
-
-
         '//////////////////////////////////////////////////////////////////
         If BAR_VOUT(0, Me.Name) > VOUT_Max(Me.Name) Then
             BAR_VOUT(0, Me.Name) = VOUT_Max(Me.Name)
@@ -77,6 +68,14 @@ Partial Public Class frm_VOUT
         If BAR_VOUT(0, Me.Name) + VOUT_TRIM(Me.Name) > VOUT_Max(Me.Name) Then
             VOUT_TRIM(Me.Name) = VOUT_Max(Me.Name) - BAR_VOUT(0, Me.Name)
             Set_Val("VOUT_TRIM", Me.Name)
+        End If
+
+        If VOUT_TRIM(Me.Name) < 0 Then
+            swf_VOUT.SetVariable("ll_0", V_2_Y(0))
+        Else
+            ' Maps trim onto a 415-unit span ending at 479. Trim 6 with max 12 gives 479 - 208 =
+            ' 271. This uses the clamped trim, the one saved.
+            swf_VOUT.SetVariable("ll_0", 479 - Math.Ceiling((VOUT_TRIM(Me.Name) / VOUT_Max(Me.Name)) * 415))
         End If
 
         If BAR_VOUT(3, Me.Name) > VOUT_Max(Me.Name) Then

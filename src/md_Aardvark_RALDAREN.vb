@@ -153,9 +153,11 @@ Module md_Aardvark_RALDAREN
 
         Dev_Count = 0
 
-        ' 256 is 64 devices x 4 columns, and 32768 is 512 registers x 64 devices.
+        ' 256 is 64 devices x 4 columns, 32768 is 512 registers x 64 devices and 2176 is 34 board
+        ' values x 64 devices.
         Array.Clear(Device_Address, 0, 256)
         Array.Clear(Reg_Value, 0, 32768)
+        Array.Clear(Board, 0, 2176)
         Num_Dev = 0
         For Index = 0 To 7
             If Device_Address_Temp(Index, 0) <> 0 Then
@@ -188,10 +190,11 @@ Module md_Aardvark_RALDAREN
                                     Next Reg_Index
 
                                     ' Windows are tied to a device by a Name holding its index, so
-                                    ' open windows are renamed to the new index.
+                                    ' open windows are renamed to the new index. The "+" keeps a
+                                    ' later match from renaming them again; it goes after the scan.
                                     For Each child_win As Form In frm_Main.MdiChildren
                                         If child_win.Name = Backup_Index.ToString Then
-                                            child_win.Name = CStr(Num_Dev)
+                                            child_win.Name = "+" & CStr(Num_Dev)
                                         End If
                                     Next
                                     For Each child_win As Form In frm_Main.MdiChildren
@@ -211,6 +214,10 @@ Module md_Aardvark_RALDAREN
                 End If
             End If
         Next Index
+
+        For Each child_win As Form In frm_Main.MdiChildren
+            child_win.Name = child_win.Name.TrimStart("+"c)
+        Next
 
         No_of_Aardvark = Dev_Count
         ' No chip added means simulation.
@@ -296,6 +303,8 @@ Module md_Aardvark_RALDAREN
                 Temp_rw = rw
                 Temp_high_bit = high_bit
                 Temp_low_bit = low_bit
+                ' The local Temp_Data hides the saved one, so it is named in full.
+                md_Globals.Temp_data = data
                 Backup_Data = data
             End If
             register = CInt(Ext_Add_Conv(reg_pointer, "4G")) 'convert to number.  
@@ -345,7 +354,7 @@ Module md_Aardvark_RALDAREN
             Rd_Mask = Rd_Mask - mask
             Backup_Data = data
 
-            If (rw <> "RO") Then
+            If (rw <> "R") Then
                 frm_Link.btn_EEPROM.BackgroundImage = frm_Main.imlst_EEPROM.Images(0)
             End If
             Select Case reg_type
@@ -624,6 +633,8 @@ Module md_Aardvark_RALDAREN
                     Write_2(0) = &HD4
                     response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 2, Write_2)
                     Delay(50)
+                Else
+                    response = 1
                 End If
             ' Always writes the full 512-byte page, whatever start_byte and end_byte say.
             Case "W"
@@ -701,8 +712,8 @@ Module md_Aardvark_RALDAREN
     ''' <summary>
     ''' Retries the last I2C call using its saved arguments. With Attempts starting at 0, six failed
     ''' transfers in a row (the first plus five retries) reach Communication_Lost, and any success
-    ''' resets Attempts. The retry writes into Temp_data and does not change the first call's return
-    ''' value.
+    ''' resets Attempts. The retry sends Temp_data, the first call's data, a read's result goes
+    ''' into Temp_data, and the first call's return value does not change.
     ''' </summary>
     Public Sub Communication_Filter(ByVal error_code As Integer, ByVal id As Integer)
         If (Attempts > 4) Then

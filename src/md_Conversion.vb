@@ -4,9 +4,9 @@ Partial Module md_Conversion
 
     Sub Cal_Nom(ByVal id As Integer)
 
-        ' Board-derived values are used only when W_Protect is 0 and Chip_Password(1) is 1;
-        ' otherwise fixed defaults apply.
-        If W_Protect(Global_ID) = 0 And Chip_Password(1, Global_ID) = 1 Then
+        ' Board-derived values are used only when this device's W_Protect is 0 and its
+        ' Chip_Password(1) is 1; otherwise fixed defaults apply.
+        If W_Protect(id) = 0 And Chip_Password(1, id) = 1 Then
 
 
             Output_Voltage(1, id) = (Board(5, id) + Board(6, id)) / Board(6, id)

@@ -104,7 +104,7 @@ Module md_GUI_Enviornment
             ' The caption is built from Device_Address(id, 3) and the hex form of
             ' Device_Address(id, 2). Values 1 and &H70 give "..1-70h: Flags and Readings". This
             ' caption is the only key used to detect an existing window.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Flags and Readings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Flags and Readings"
             ' The loop does not stop at the first match, so every child with this caption is
             ' activated.
             For Each obj As Form In frm_Main.MdiChildren
@@ -137,7 +137,7 @@ Module md_GUI_Enviornment
          Case "Setup"
             ' "Setup" and "Temp Setup" build the same caption. Whichever of the two is open blocks
             ' the other for that device.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Setup"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Setup"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -163,7 +163,7 @@ Module md_GUI_Enviornment
          Case "Temp Setup"
             ' Same caption as "Setup". If frm_Setup_Main is already open for this device, it is
             ' activated instead of creating frm_Board_Setup.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Setup"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Setup"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -185,7 +185,7 @@ Module md_GUI_Enviornment
             End If
 
          Case "Registers"
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Register Map"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Register Map"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -207,7 +207,7 @@ Module md_GUI_Enviornment
             End If
 
          Case "VOUT"
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: VOUT Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: VOUT Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -229,7 +229,7 @@ Module md_GUI_Enviornment
             End If
 
          Case "VIN"
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: VIN Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: VIN Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -253,7 +253,7 @@ Module md_GUI_Enviornment
          Case "Monitor"
             ' The board picture with live readings. Its Flags_Readings command opens "Indicators2"
             ' beside it.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Monitor"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Monitor"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -278,7 +278,7 @@ Module md_GUI_Enviornment
          Case "PWM_SR"
             ' Shares its caption with "PWM_SR50", so frm_PWM and frm_PWM50 cannot both be open for
             ' one device.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: PWM SR Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: PWM SR Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -302,7 +302,7 @@ Module md_GUI_Enviornment
             End If
 
          Case "PWM_SR50"
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: PWM SR Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: PWM SR Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -326,7 +326,7 @@ Module md_GUI_Enviornment
             End If
 
          Case "CS1"
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: CS1 and CS3 Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: CS1 and CS3 Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -348,7 +348,7 @@ Module md_GUI_Enviornment
             End If
 
          Case "CS2"
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: IOUT Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: IOUT Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -373,7 +373,7 @@ Module md_GUI_Enviornment
          Case "Flags"
 
             ' Shares its caption with "Flags50", so only one fault-response form opens per device.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Fault Response"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Fault Response"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -397,7 +397,7 @@ Module md_GUI_Enviornment
 
          Case "Flags50"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Fault Response"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Fault Response"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -420,7 +420,7 @@ Module md_GUI_Enviornment
             End If
 
          Case "General"
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: General Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: General Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -443,7 +443,7 @@ Module md_GUI_Enviornment
 
          Case "PSOn"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: CTRL Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: CTRL Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -466,7 +466,7 @@ Module md_GUI_Enviornment
 
          Case "CCM"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Constant Current Mode Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Constant Current Mode Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -491,7 +491,7 @@ Module md_GUI_Enviornment
 
          Case "Filter"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Filter Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Filter Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -516,7 +516,7 @@ Module md_GUI_Enviornment
 
          Case "Scope"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Scope"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Scope"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -543,7 +543,7 @@ Module md_GUI_Enviornment
 
             ' Shares its caption with "Adaptive_Settings50", so only one adaptive dead-time form
             ' opens per device.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Adaptive Dead Time Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Adaptive Dead Time Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -568,7 +568,7 @@ Module md_GUI_Enviornment
 
          Case "Adaptive_Settings50"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Adaptive Dead Time Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Adaptive Dead Time Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -593,7 +593,7 @@ Module md_GUI_Enviornment
 
          Case "SoftS"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Soft Start and Stop"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Soft Start and Stop"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -616,7 +616,7 @@ Module md_GUI_Enviornment
 
          Case "PGOOD"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: PGOOD Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: PGOOD Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -639,7 +639,7 @@ Module md_GUI_Enviornment
 
          Case "Chip Password"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Chip Password"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Chip Password"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -662,7 +662,7 @@ Module md_GUI_Enviornment
 
          Case "GUI Settings"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: GUI Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: GUI Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -685,7 +685,7 @@ Module md_GUI_Enviornment
 
          Case "Reset Chip Password"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Reset Password"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Reset Password"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -708,7 +708,7 @@ Module md_GUI_Enviornment
 
          Case "Temperature"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Temperature Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Temperature Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -731,7 +731,7 @@ Module md_GUI_Enviornment
 
          Case "Trim"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Trim Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Trim Settings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -755,7 +755,7 @@ Module md_GUI_Enviornment
          Case "Indicators2"
 
             ' Same caption as "Indicators": an already open frm_IndFlags is activated instead.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Flags and Readings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Flags and Readings"
             For Each obj As Form In frm_Main.MdiChildren
                If obj.Text = obj_name Then
                   is_open = True
@@ -779,7 +779,7 @@ Module md_GUI_Enviornment
 
         Case "SyncNFlag"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Sync Settings"
+            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Sync Settings"
             For Each obj As Form In frm_Main.MdiChildren
                 If obj.Text = obj_name Then
                     is_open = True

@@ -238,9 +238,8 @@ Module md_Get_Set
             Case "Chip Password", "Chip Password Lock"              ' a wrong value locks again
                 ok = Wr(id, &HD7, 15, 0, Chip_Password(0, id))
             Case "Change Password"
-                ' frm_Reset stores the value at CInt(Me.Name), which its Activated handler also
-                ' puts in Selected_ID, and passes Global_ID: old password first, then the new one.
-                ok = Wr(id, &HD7, 15, 0, Chip_Password(0, Selected_ID))
+                ' frm_Reset sends its own device's value: old password first, then the new one.
+                ok = Wr(id, &HD7, 15, 0, Chip_Password(0, id))
             Case "Unlock", "Lock"                                   ' TRIM_PASSWORD: &HFF unlocks
                 ok = Wr(id, &HD6, 7, 0, IIf(name = "Unlock", &HFF, 0))
             Case "Unlock EEPROM", "Lock EEPROM"                     ' EEPROM_PASSWORD: &HFF unlocks

@@ -54,9 +54,9 @@ Module md_Load_Save
         Dim NR As New StreamReader(FileName) 'Read file.
         CmdReg = 0
         Add = NR.ReadLine
-        ' This reads exactly 33 lines, so the file must have at least that many, each with a name
-        ' and a unit separated by a comma.
-        Do Until CmdReg = 33
+        ' This reads exactly 34 lines, entries 0 to 33, so the file must have at least that many,
+        ' each with a name and a unit separated by a comma.
+        Do Until CmdReg = 34
             s_board = Split(Add, ",")
             Board_Name(CmdReg, 0) = s_board(0)
             Board_Name(CmdReg, 1) = s_board(1)
@@ -213,13 +213,14 @@ Module md_Load_Save
             If Add = "Board Settings" Then Exit Do
         Loop
 
-        ' For a board-only load, the RW registers are read from the chip and staged, so the
+        ' For a board-only load, the RW registers are read from the chip and staged, and the WO
+        ' registers, which can't be read, are staged from the values last written, so the
         ' write-back below rewrites their current values.
         If load_type = "Brd" Then
             reg_add = 0
             Do Until reg_add > 511
-                If Reg(reg_add, 1) = "RW" And Reg(reg_add, 3) = 0 Then
-                    Get_Data(reg_add, id)
+                If (Reg(reg_add, 1) = "RW" Or Reg(reg_add, 1) = "WO") And Reg(reg_add, 3) = 0 Then
+                    If Reg(reg_add, 1) = "RW" Then Get_Data(reg_add, id)
                     Reg_Value_Temp(reg_add, id) = Reg_Value(reg_add, id)
                 End If
                 reg_add = reg_add + 1
@@ -393,6 +394,7 @@ Module md_Load_Save
             End If
             Add = NR.ReadLine
         Loop
+        NR.Close()
         Set_Val("Go PWM", id)
         Set_Val("Go Frequency", id)
         Set_Val("Go VS", id)
@@ -664,7 +666,7 @@ Module md_Load_Save
         Do Until I > 251
             If Reg(I, 1) = "RW" And Reg(I, 3) = 0 Then
                 Get_Data(I, id)
-                If Reg_Value(I, id) > 255 Then
+                If Reg(I, 2) = 2 Then
                     'Set it for a word command
                     bin = System.Convert.ToString(Reg_Value(I, id), 2).PadLeft(16, "0"c) 'Convert it into binary
                     sum = 2 + I + System.Convert.ToInt32(Left(bin, 8), 2) + (Reg_Value(I, id) And 255)
@@ -691,7 +693,7 @@ Module md_Load_Save
         Do Until I > 431
             If Reg(I, 1) = "RW" And Reg(I, 3) = 0 Then
                 Get_Data(I, id)
-                If Reg_Value(I, id) > 255 Then
+                If Reg(I, 2) = 2 Then
                     'Set it for a word command
                     bin = System.Convert.ToString(Reg_Value(I, id), 2).PadLeft(16, "0"c) 'Convert it into binary
                     ' 256 + J here, and 255 + J for byte records, both count the length byte (2 or
@@ -756,10 +758,9 @@ Module md_Load_Save
     End Function
 
     Private Function rHex_word(ByVal s As Long) As String
-        ' This pads to four digits only for 256 to 4095. A value below 256 would come out as three
-        ' digits, so callers pass only values above 255.
+        ' This pads to four digits, so a word register below 256 still fills its record.
         If s < 4096 Then
-            Return "0" & Hex(s)
+            Return Hex(s).PadLeft(4, "0"c)
         Else
             Return Hex(s)
         End If

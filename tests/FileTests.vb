@@ -64,6 +64,7 @@ Public Class FileTests
         Load_Board(_file & "b", Id)
         Assert.Equal({&H3000, &H12}, {Chip(&H21), Chip(&HFE05)})
         Assert.Equal(12.5, Board(4, Id))
+        Save_Reg(_file, Id)                                     ' the loaded file is free again
     End Sub
 
     <Fact>
@@ -90,6 +91,7 @@ Public Class FileTests
         Dim lines() As String = IO.File.ReadAllLines(_file)
         Assert.Contains(":0100010000FE", lines)                 ' OPERATION, a byte record
         Assert.Contains(":020021003000AD", lines)               ' VOUT_COMMAND, a word record
+        Assert.Contains(":020024000000DA", lines)               ' VOUT_MAX at 0, a word record too
         Assert.Contains(":01FE050012EA", lines)                 ' an extended register
         Assert.Contains(":0200D30000002B", lines)               ' EEPROM offset 0
         ' Page B3 as Save_Board_EEPROM lays it out: marker 1 2 3, then per entry MantH MantL Exp

@@ -21,6 +21,8 @@ Public Class LockTests
         Board(32, 0) = 0
         MyProject.Forms.frm_Link.btn_PartLock.PerformClick()
         Dim pwd As frm_Pwd = Window_Captioned("..345-70h: Chip Password")
+        Type_Password(pwd.swf_Pwd, "")                          ' Enter with no digit is ignored
+        Assert.False(pwd.lbl_warn.Visible)
         Type_Password(pwd.swf_Pwd, "1234")
         Get_Val("Chip Password Flag", 0)
         Assert.Equal(0, Chip_Password(1, 0))
@@ -50,22 +52,40 @@ Public Class LockTests
     End Sub
 
     <Fact>
-    Public Sub Reset_window_changes_the_password_and_the_new_one_unlocks()
-        Connect()
+    Public Sub Reset_window_changes_the_password_of_its_own_device_and_the_new_one_unlocks()
+        Connect("2")
         Board(32, 0) = 1
         Board(33, 0) = &HFFFF
         Lock_Unlock("Setup")
         Open_Window("Reset Chip Password", 0)
         Dim reset As frm_Reset = Window_Captioned("..345-70h: Reset Password")
+        MyProject.Forms.frm_Link.cmb_MultiDev.SelectedIndex = 1 ' the link bar moved on to 71h
+        Type_Password(reset.swf_Pwd, "")                        ' Enter with no digit, at each step
         Type_Password(reset.swf_Pwd, "FFFF")
+        Type_Password(reset.swf_Pwd, "")
         Type_Password(reset.swf_Pwd, "1234")
         Assert.True(reset.IsDisposed)
+        MyProject.Forms.frm_Link.cmb_MultiDev.SelectedIndex = 0
         Lock_Unlock("Setup")
         Lock_Unlock("Setup")
         Dim pwd As frm_Pwd = Window_Captioned("..345-70h: Chip Password")
         Type_Password(pwd.swf_Pwd, "1234")
         Get_Val("Chip Password Flag", 0)
         Assert.Equal(1, Chip_Password(1, 0))
+        Close_Windows()
+    End Sub
+
+    <Fact>
+    Public Sub Nominals_follow_the_lock_state_of_their_own_device()
+        Connect("2")
+        Board(32, 0) = 1
+        Board(33, 0) = &HFFFF
+        Lock_Unlock("Setup")                                    ' 70h unlocked, 71h still locked
+        Get_Val("Chip Password Flag", 1)
+        Board(5, 1) = 3
+        Board(6, 1) = 1
+        Cal_Nom(1)
+        Assert.Equal(48.0, CDbl(Output_Voltage(1, 1)))          ' the defaults, not (3 + 1) / 1
         Close_Windows()
     End Sub
 
@@ -96,6 +116,11 @@ Public Class LockTests
         Array.Clear(EEPROM_GUI_Val, 0, EEPROM_GUI_Val.Length)
         page.cmb_Reload.PerformClick()
         Assert.Equal({"72", "105", "0"}, {page.lv_dec.Items(0).SubItems(1).Text, page.lv_dec.Items(1).SubItems(1).Text, page.lv_dec.Items(2).SubItems(1).Text})
+        page.txbx_Input.Text = ""                               ' every character deleted by hand
+        Assert.Equal("0", page.lv_dec.Items(0).SubItems(1).Text)
+        page.cmb_Apply.PerformClick()
+        page.cmb_Reload.PerformClick()
+        Assert.Equal("0", page.lv_dec.Items(0).SubItems(1).Text)
         Close_Windows()
     End Sub
 End Class

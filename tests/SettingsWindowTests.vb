@@ -58,13 +58,19 @@ Public Class SettingsWindowTests
     End Sub
 
     <Fact>
-    Public Sub VOUT_clamps_a_bar_above_VOUT_Max_and_writes_the_clamp_back()
+    Public Sub VOUT_clamps_a_bar_and_a_trim_above_VOUT_Max_and_writes_and_shows_the_clamp()
         VOUT_Max(0) = 12
         Dim raw As Integer = 13 * 1024                  ' VOUT_MARGIN_HIGH 13 V
         Assert.True(I2C(0, &H25, "W", 15, 0, raw))
+        raw = 11 * 1024                                 ' VOUT_COMMAND 11 V and a trim of 3 V
+        Assert.True(I2C(0, &H21, "W", 15, 0, raw))
+        raw = 3 * 1024
+        Assert.True(I2C(0, &H22, "W", 15, 0, raw))
         Open_Window("VOUT", 0)
         Assert.Equal(12 * 1024, Chip(&H25, 15, 0))
         Assert.Equal("64", Window(Of frm_VOUT)().swf_VOUT.GetVariable("ll_bar_3"))     ' 479 - 415
+        Assert.Equal(1 * 1024, Chip(&H22, 15, 0))      ' the trim clamped to 12 - 11 V
+        Assert.Equal("444", Window(Of frm_VOUT)().swf_VOUT.GetVariable("ll_0"))        ' and shown so
         Window(Of frm_VOUT)().swf_VOUT.RaiseFSCommand("Close", "")
         Assert.Null(Window(Of frm_VOUT)())
     End Sub

@@ -51,7 +51,7 @@ Public Class StartupTests
     End Sub
 
     <Fact>
-    Public Sub With_no_adapter_Connect_gives_simulation_mode_with_the_simulation_settings()
+    Public Sub With_no_adapter_Connect_gives_simulation_mode_whose_board_a_chip_found_later_does_not_inherit()
         Close_Windows()
         Load_Reg_Map()
         Environment.SetEnvironmentVariable("AARDVARK_STUB", "0")
@@ -66,6 +66,15 @@ Public Class StartupTests
         Assert.Equal(&HFA, Reg_Value(&H33, 0))          ' FREQUENCY_SWITCH from Simulation.51s
         Assert.Equal("Simulation", MyProject.Forms.frm_Tools.lblrf.Text)
         Assert.False(MyProject.Forms.frm_Devices.Visible)
+
+        Board(33, 0) = &H1234                           ' a password remembered in simulation
+        Environment.SetEnvironmentVariable("AARDVARK_STUB", "1")
+        MyProject.Forms.frm_Devices.Show()
+        Application.DoEvents()
+        MyProject.Forms.frm_Devices.btn_Connect.PerformClick()
+        Application.DoEvents()
+        Assert.False(Simulation_Mode)
+        Assert.Equal(0.0, Board(33, 0))                 ' is not handed to the chip found next
     End Sub
 
     <Fact>
