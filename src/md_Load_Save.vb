@@ -503,8 +503,8 @@ Module md_Load_Save
 
         s = Split(add, "\")
 
-        ' The third backslash-separated part is shown, so the path needs at least two backslashes.
-        frm_Tools.lblbf.Text = s(2)
+        ' The last backslash-separated part, the file name, is shown.
+        frm_Tools.lblbf.Text = s(UBound(s))
         Load_Board(Application.StartupPath & add, Dev_Num)
 
     End Sub

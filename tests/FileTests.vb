@@ -79,9 +79,13 @@ Public Class FileTests
             Load_Default_Board(Id)
             Assert.Equal(12.5, Board(4, Id))
             Assert.Equal("Tests.51b", MyProject.Forms.frm_Tools.lblbf.Text)
+            Answering(Sub() Save_Board(IO.Path.Combine(Application.StartupPath, "Tests.51b"), Id))
+            Load_Default_Board(Id)                              ' one in the program folder itself
+            Assert.Equal("Tests.51b", MyProject.Forms.frm_Tools.lblbf.Text)
         Finally
             IO.File.WriteAllText(nr, original)
             IO.Directory.Delete(folder, True)
+            IO.File.Delete(IO.Path.Combine(Application.StartupPath, "Tests.51b"))
         End Try
     End Sub
 
