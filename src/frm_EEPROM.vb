@@ -6,8 +6,8 @@ Public Class frm_EEPROM
     Dim p As Integer = 2
 
     Private Sub txbx_Input_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txbx_Input.TextChanged
-        ' Empty text, as left by Clear or by deleting every character, zeroes buffer and list
-        ' through Clear.
+        ' Empty text, left by Clear or by deleting every character, zeroes buffer and list
+        ' through Clear's handler.
         If txbx_Input.Text <> "" Then
             lbl_char.Text = Str(512 - txbx_Input.TextLength) + " Characters left"
             Dim Text As String = txbx_Input.Text

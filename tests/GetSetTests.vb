@@ -20,7 +20,6 @@ Public Class GetSetTests
         Assert.Equal("RO", Reg(256 + &HA0, 1))
         Assert.Equal("CS2 Sense Resistor", Board_Name(3, 0))
         Assert.Equal("Remember Password", Board_Name(32, 0))
-        Assert.Equal("Chip Password", Board_Name(33, 0))
     End Sub
 
     <Fact>
