@@ -77,7 +77,8 @@ Module md_Get_Set
                 ok = Rd(id, &HFE69, 7, 0, PS_Threshold(id))         ' item i = i * 5 ns
             Case "FB Open Loop", "PWMD", "Overflow"
                 ok = Rd(id, OutReg(name), 5, 0, v)                  ' bits 0..5 = A, B, C, D, SR1, SR2
-                For i = 0 To IIf(ok, 5, -1)
+                If Not ok Then Exit Select
+                For i = 0 To 5
                     If name = "FB Open Loop" Then FBOP(i, id) = Bit(v, i)
                     If name = "PWMD" Then PWMD(i, id) = Bit(v, i) = 1
                     If name = "Overflow" Then Overflow(i, id) = Bit(v, i)
@@ -93,7 +94,8 @@ Module md_Get_Set
                 ok = Rd(id, &HFE3A, 5, 0, SR_Delay(id))             ' item i = i * 5 ns
             Case "OUT_AB_DTAS", "OUT_CD_DTAS", "SR_12_DTAS"
                 ok = Rd(id, DtasReg(name), 7, 0, v)                 ' slot k = bit k
-                For i = 0 To IIf(ok, 7, -1)
+                If Not ok Then Exit Select
+                For i = 0 To 7
                     If name = "OUT_AB_DTAS" Then OUT_AB_DTAS(i, id) = Bit(v, i)
                     If name = "OUT_CD_DTAS" Then OUT_CD_DTAS(i, id) = Bit(v, i)
                     If name = "SR_12_DTAS" Then SR_12_DTAS(i, id) = Bit(v, i)
