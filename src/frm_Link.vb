@@ -2,7 +2,7 @@ Imports Microsoft.Win32
 Imports System.Drawing.Color
 Imports System.Drawing.Imaging
 Imports System.Windows.Forms
-Imports aardvark_net
+Imports TotalPhase
 
 Partial Public Class frm_Link
 

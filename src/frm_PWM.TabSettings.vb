@@ -1,4 +1,4 @@
-Imports Aardvark, System.Math
+Imports TotalPhase, System.Math
 
 Partial Public Class frm_PWM
     Inherits System.Windows.Forms.Form

@@ -1,7 +1,5 @@
 Option Explicit On
 
-Imports aardvark_net.CLib
-
 Partial Module md_Conversion
     'This module contains functions for converting between register values and user world
 
