@@ -1,5 +1,5 @@
 ''' <summary>
-''' A device window in its plainest form: it shows its caption and a Close button, which also
+''' A plain device window: it shows its caption and a Close button, which also
 ''' works where Open_Window removes the border. Like the other device windows its Name holds the
 ''' device index, activation selects that device and closing takes it off the navigator.
 ''' </summary>
@@ -33,7 +33,7 @@ Public Class frm_Device_Window
     End Sub
 End Class
 
-' The windows whose content is not in this code, in their plainest working form.
+' Device windows with no controls of their own: each shows its caption and a Close button.
 Public Class frm_Board_Setup : Inherits frm_Device_Window : End Class
 Public Class frm_VIN : Inherits frm_Device_Window : End Class
 Public Class frm_CS1 : Inherits frm_Device_Window : End Class

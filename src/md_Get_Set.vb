@@ -5,7 +5,7 @@
 ''' before and writes it; command names send their command. Both return the combined result of
 ''' their I2C() calls, so they give False while Scan is True or when a transfer fails.
 '''
-''' Encodings chosen here where the callers leave a choice (registers from the command list):
+''' Register encodings (registers from the command list):
 ''' - PWM edges: 12-bit codes in 5 ns steps; MSB byte in its own register, the low nibble in the
 '''   shared LSB register (rising edge bits 3:0, falling edge bits 7:4); µs = code * 0.005.
 ''' - Modulation (&amp;HFE50-52) and volt-second balance (&amp;HFE55-57): one register per output
@@ -22,8 +22,8 @@
 ''' - VOUT bars (linear16, 2^-10 V): bar 0 VOUT_COMMAND, 3 VOUT_MARGIN_HIGH, 4 VOUT_MARGIN_LOW,
 '''   5 VOUT_OV_FAULT_LIMIT, 6 POWER_GOOD_ON, 7 POWER_GOOD_OFF, 9 VOUT_UV_FAULT_LIMIT,
 '''   11 VOUT_MAX, 13 VOUT_CAL_OFFSET.
-''' - Names whose value lives in a window missing from src (DT, DTThresh, DTUpdate, DTAvgT,
-'''   Transition Rate) read their registers into Reg_Value, and Set_Val writes Reg_Value back.
+''' - Names with no global of their own (DT, DTThresh, DTUpdate, DTAvgT, Transition Rate)
+'''   read their registers into Reg_Value, and Set_Val writes Reg_Value back.
 ''' </summary>
 Module md_Get_Set
 
@@ -435,7 +435,7 @@ Module md_Get_Set
         End If
     End Function
 
-    ' Registers whose values have no global in src: Get refreshes Reg_Value, Set writes it back.
+    ' Registers whose values have no global of their own: Get refreshes Reg_Value, Set writes it back.
     Private Function Cache(ByVal id As Integer, ByVal rw As String, ByVal name As String) As Boolean
         Dim regs() As Integer
         Dim d As Integer
