@@ -5,14 +5,14 @@ Module md_Aardvark_RALDAREN
         Dim Read_Buffer(15) As Byte
 
         Dim Aardvark_Handle As Integer
-        Dim Check_ID As Integer
+        Dim Probe_Address As Integer
 
-        Dim Aardvark_Port As Integer
+        Dim Chips_Found As Integer
         Dim Dev_Count As Integer
         Dim index As Integer
         Dim Num_Dev_Aardvark As Integer
 
-        Dim Version_Num As Integer
+        Dim response As Integer
 
         ' Blocks I2C calls until Add_Devices clears it, so no register traffic reaches a bus while
         ' adapters are reopened.
@@ -65,57 +65,57 @@ Module md_Aardvark_RALDAREN
             'Does not count the 0 device
             Num_Dev_Aardvark = Num_Dev_Aardvark - 1
 
-            Aardvark_Port = 0
+            Chips_Found = 0
             Write_Buffer(0) = &HAD
             'This will scan all addresses for the devices
             For Dev_Count = 0 To Num_Dev_Aardvark
-                Aardvark_Port = 0
+                Chips_Found = 0
                 ' Each adapter is probed at addresses &H70 to &H77, eight in all, matching data
                 ' columns 2 to 9 of Device_Address_Temp.
-                Check_ID = &H70
+                Probe_Address = &H70
                 Do
                     Read_Buffer(0) = &H0
                     ' Command byte &HAD is written without a stop, then two bytes are read back
                     ' with a repeated start.
-                    Version_Num = TotalPhase.AardvarkApi.aa_i2c_write(Ardvk_Handle_Ary(Dev_Count, 0), Check_ID, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_STOP, 1, Write_Buffer)
-                    Version_Num = TotalPhase.AardvarkApi.aa_i2c_read(Ardvk_Handle_Ary(Dev_Count, 0), Check_ID, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 2, Read_Buffer)
+                    response = TotalPhase.AardvarkApi.aa_i2c_write(Ardvk_Handle_Ary(Dev_Count, 0), Probe_Address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_STOP, 1, Write_Buffer)
+                    response = TotalPhase.AardvarkApi.aa_i2c_read(Ardvk_Handle_Ary(Dev_Count, 0), Probe_Address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 2, Read_Buffer)
                     num_devices = Read_Buffer(0) + (Read_Buffer(1) * 256)
 
                     ' A chip counts as an ADP1050 only when the two-byte reply, low byte first,
                     ' equals &H4150 and the read returned nonzero.
-                    If num_devices = &H4150 And (Not Version_Num = 0) Then
+                    If num_devices = &H4150 And (Not response = 0) Then
                         Dev_Type = "ADP1050"
-                        Device_Address_Temp(Dev_Count, Aardvark_Port + 2) = Check_ID
+                        Device_Address_Temp(Dev_Count, Chips_Found + 2) = Probe_Address
                         Device_Address_Temp(Dev_Count, 0) = Ardvk_Handle_Ary(Dev_Count, 0)
                         Device_Address_Temp(Dev_Count, 1) = Ardvk_Handle_Ary(Dev_Count, 1)
-                        Aardvark_Port = Aardvark_Port + 1
+                        Chips_Found = Chips_Found + 1
                     End If
-                    Check_ID = Check_ID + 1
-                Loop Until Check_ID > &H77
+                    Probe_Address = Probe_Address + 1
+                Loop Until Probe_Address > &H77
                 ' The ADP1051 probe runs only when no ADP1050 answered on this adapter. Dev_Type
                 ' is shared, so the last match on any adapter decides the label.
-                If Aardvark_Port = 0 Then
-                    Check_ID = &H70
+                If Chips_Found = 0 Then
+                    Probe_Address = &H70
                     Do
                         Read_Buffer(0) = &H0
-                        Version_Num = TotalPhase.AardvarkApi.aa_i2c_write(Ardvk_Handle_Ary(Dev_Count, 0), Check_ID, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_STOP, 1, Write_Buffer)
-                        Version_Num = TotalPhase.AardvarkApi.aa_i2c_read(Ardvk_Handle_Ary(Dev_Count, 0), Check_ID, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 2, Read_Buffer)
+                        response = TotalPhase.AardvarkApi.aa_i2c_write(Ardvk_Handle_Ary(Dev_Count, 0), Probe_Address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_STOP, 1, Write_Buffer)
+                        response = TotalPhase.AardvarkApi.aa_i2c_read(Ardvk_Handle_Ary(Dev_Count, 0), Probe_Address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 2, Read_Buffer)
                         num_devices = Read_Buffer(0) + (Read_Buffer(1) * 256)
-                        If num_devices = &H4151 And (Not Version_Num = 0) Then
+                        If num_devices = &H4151 And (Not response = 0) Then
                             Dev_Type = "ADP1051"
-                            Device_Address_Temp(Dev_Count, Aardvark_Port + 2) = Check_ID
+                            Device_Address_Temp(Dev_Count, Chips_Found + 2) = Probe_Address
                             Device_Address_Temp(Dev_Count, 0) = Ardvk_Handle_Ary(Dev_Count, 0)
                             Device_Address_Temp(Dev_Count, 1) = Ardvk_Handle_Ary(Dev_Count, 1)
-                            Aardvark_Port = Aardvark_Port + 1
+                            Chips_Found = Chips_Found + 1
                         End If
-                        Check_ID = Check_ID + 1
-                    Loop Until Check_ID > &H77
+                        Probe_Address = Probe_Address + 1
+                    Loop Until Probe_Address > &H77
 
                 End If
                 ' Overwritten for each adapter, so it ends as the count from the last one.
-                Num_Dev_SUP = Aardvark_Port
+                Num_Dev_SUP = Chips_Found
                 ' Adapters with no chip are closed here, and the rest stay open for Add_Devices.
-                If Aardvark_Port = 0 Then
+                If Chips_Found = 0 Then
                     TotalPhase.AardvarkApi.aa_close(Ardvk_Handle_Ary(Dev_Count, 0))
                 End If
             Next
@@ -130,7 +130,7 @@ Module md_Aardvark_RALDAREN
         Dim Backup_Index As Integer
         Dim Reg_Index As Integer
         Dim address_same As Boolean
-        Dim path As String
+        Dim unique_id_text As String
 
         Dim New_Device_Num(63) As Integer
         Dim Device_Num As Integer
@@ -172,9 +172,9 @@ Module md_Aardvark_RALDAREN
                             ' Column 3 holds the unique ID from its eighth digit on, so 2237012345
                             ' gives 345. An ID of seven digits or fewer makes Substring or CInt
                             ' throw.
-                            path = Device_Address_Temp(Index, 1).ToString
-                            path = path.Substring(7)
-                            Device_Address(Num_Dev, 3) = CInt(path)
+                            unique_id_text = Device_Address_Temp(Index, 1).ToString
+                            unique_id_text = unique_id_text.Substring(7)
+                            Device_Address(Num_Dev, 3) = CInt(unique_id_text)
                             address_same = False
                             For Backup_Index = 0 To 63
                                 ' A chip is matched to its old entry by adapter unique ID and I2C
@@ -276,7 +276,7 @@ Module md_Aardvark_RALDAREN
     'if you get a response of 1 then the function has PASSED.
 
     Public Function I2C(ByVal id As Integer, ByVal reg_pointer As Integer, ByVal rw As String, ByVal high_bit As Integer, ByVal low_bit As Integer, ByRef data As Integer) As Boolean
-        Dim slave_address As Long
+        Dim adapter_handle As Long
         Dim response As Integer
         Dim Write_Buffer(15) As Byte
         Dim Read_Buffer(15) As Byte
@@ -284,12 +284,12 @@ Module md_Aardvark_RALDAREN
         Dim mask As Integer
         Dim register As Integer
         Dim index As Integer
-        Dim reg_address As Integer
+        Dim pointer_bytes As Integer
         Dim reg_byte_count As Integer
-        Dim empty_index As Integer
+        Dim slave_address As Integer
         Dim Backup_Data As Integer
         Dim Rd_Mask As Integer
-        Dim Temp_Data As Integer
+        Dim current_value As Integer
         Dim reg_type As String
         Dim item As ListViewItem
         ' While Scan is True the whole body is skipped and the function returns False with data
@@ -303,8 +303,7 @@ Module md_Aardvark_RALDAREN
                 Temp_rw = rw
                 Temp_high_bit = high_bit
                 Temp_low_bit = low_bit
-                ' The local Temp_Data hides the saved one, so it is named in full.
-                md_Globals.Temp_data = data
+                Temp_data = data
                 Backup_Data = data
             End If
             register = CInt(Ext_Add_Conv(reg_pointer, "4G")) 'convert to number.  
@@ -317,8 +316,8 @@ Module md_Aardvark_RALDAREN
             If (reg_type = "RW" And low_bit = 0) And high_bit = (Reg(register, 2) * 8) - 1 Then
                 reg_type = "WO"
             End If
-            slave_address = Device_Address(id, 0)
-            empty_index = Device_Address(id, 2)
+            adapter_handle = Device_Address(id, 0)
+            slave_address = Device_Address(id, 2)
 
             reg_byte_count = CInt(Reg(register, 2))
             'this is for EEPROM.  Since the eeprom is 1 byte shorter than the register pointer space
@@ -328,12 +327,12 @@ Module md_Aardvark_RALDAREN
             If reg_pointer > 255 Then
                 Write_Buffer(1) = CByte(reg_pointer And 255)
                 Write_Buffer(0) = CByte(254)
-                reg_address = 2
+                pointer_bytes = 2
                 reg_pointer = Write_Buffer(1) + 256
 
             Else
                 Write_Buffer(0) = CByte(reg_pointer)
-                reg_address = 1
+                pointer_bytes = 1
             End If
             'This sets the rd_mask and Backup_Mask to the correct value
 
@@ -360,8 +359,8 @@ Module md_Aardvark_RALDAREN
             Select Case reg_type
                 Case "RO"
                     If Simulation_Mode = False Then
-                        response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_STOP, reg_address, Write_Buffer)
-                        response = TotalPhase.AardvarkApi.aa_i2c_read(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, reg_byte_count, Read_Buffer)
+                        response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_STOP, pointer_bytes, Write_Buffer)
+                        response = TotalPhase.AardvarkApi.aa_i2c_read(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, reg_byte_count, Read_Buffer)
                         data = 0
                         ' Bytes arrive low byte first, so 34h then 12h gives &H1234.
                         For index = 0 To reg_byte_count - 1
@@ -388,26 +387,26 @@ Module md_Aardvark_RALDAREN
                     Next index
                     Rd_Mask = Rd_Mask - mask
                     If Simulation_Mode = False Then
-                        response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_STOP, reg_address, Write_Buffer)
-                        response = TotalPhase.AardvarkApi.aa_i2c_read(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, reg_byte_count, Read_Buffer)
-                        Temp_Data = 0
+                        response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_STOP, pointer_bytes, Write_Buffer)
+                        response = TotalPhase.AardvarkApi.aa_i2c_read(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, reg_byte_count, Read_Buffer)
+                        current_value = 0
                         For index = 0 To reg_byte_count - 1
-                            Temp_Data = Temp_Data + Read_Buffer(index) * (256 ^ index)
+                            current_value = current_value + Read_Buffer(index) * (256 ^ index)
                         Next index
                         'need to set bit holders to zero before writing
                     Else
-                        Temp_Data = Reg_Value(register, id)
+                        current_value = Reg_Value(register, id)
                         response = 1
                     End If
                     ' Read-modify-write keeps the bits outside the field, shifts the new value
                     ' into place and merges them. Writing 5 into [7:4] of &H1234 gives &H1254.
-                    Temp_Data = Temp_Data And Rd_Mask
+                    current_value = current_value And Rd_Mask
                     data = data * 2 ^ low_bit
-                    data = data Or Temp_Data
+                    data = data Or current_value
                     ' The short frame is pointer, low byte, high byte. The count is register bytes
                     ' plus one, so for a 1-byte register the zero placed in the third slot is
                     ' never sent.
-                    If reg_address = 1 Then
+                    If pointer_bytes = 1 Then
                         Raw_Buffer(0) = CByte(reg_pointer)
                         Raw_Buffer(1) = CByte(data And 255)
 
@@ -433,14 +432,14 @@ Module md_Aardvark_RALDAREN
                     ' register store, so later reads return what was written.
                     Reg_Value(register, id) = data
                     If Simulation_Mode = False Then
-                        response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, reg_byte_count, Raw_Buffer)
+                        response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, reg_byte_count, Raw_Buffer)
                     Else
                         response = 1
                     End If
 
                 Case "WO"
                     data = data * 2 ^ low_bit
-                    If reg_address = 1 Then
+                    If pointer_bytes = 1 Then
                         Raw_Buffer(0) = CByte(reg_pointer)
                         Raw_Buffer(1) = CByte(data And 255)
 
@@ -465,14 +464,14 @@ Module md_Aardvark_RALDAREN
                     End If
                     Reg_Value(register, id) = data
                     If Simulation_Mode = False Then
-                        response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, reg_byte_count, Raw_Buffer)
+                        response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, reg_byte_count, Raw_Buffer)
                     Else
                         response = 1
                     End If
                 ' Only the command byte is sent, with no data.
                 Case "S"
                     If Simulation_Mode = False Then
-                        response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 1, Write_Buffer)
+                        response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 1, Write_Buffer)
                     Else
                         response = 1
                     End If
@@ -502,21 +501,21 @@ Module md_Aardvark_RALDAREN
     End Function
 
     Public Function EEPROM(ByVal id As Integer, ByVal page_pointer As Integer, ByVal rw As String, ByVal end_byte As Integer, ByVal start_byte As Integer) As Boolean
-        Dim slave_address As Long
+        Dim adapter_handle As Long
         Dim Read_Buffer(512) As Byte
         Dim Write_Buffer(15) As Byte
         Dim Write_2(512) As Byte
         Dim Write_3(512) As Byte
         Dim Read_2(512) As Byte
-        Dim empty_index As Integer
+        Dim slave_address As Integer
         Dim byte_count As Integer
         Dim index As Integer
         Dim response As Integer
         Dim counter As Integer
         Dim write_counter As Integer
         Dim page_index As Integer
-        slave_address = Device_Address(id, 0)
-        empty_index = Device_Address(id, 2)
+        adapter_handle = Device_Address(id, 0)
+        slave_address = Device_Address(id, 2)
 
         Write_Buffer(0) = CByte(page_pointer)
         Select Case rw
@@ -542,7 +541,7 @@ Module md_Aardvark_RALDAREN
                 Write_3(0) = &HD2
                 Write_3(1) = CByte(byte_count)
                 If Simulation_Mode = False Then
-                    response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 2, Write_3)
+                    response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 2, Write_3)
                 Else
                     response = 1
                 End If
@@ -551,12 +550,12 @@ Module md_Aardvark_RALDAREN
                 Write_3(2) = CByte((start_byte And 65280) / 256)
                 Write_3(0) = &HD3
                 If Simulation_Mode = False Then
-                    response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 3, Write_3)
+                    response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 3, Write_3)
 
-                    response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_STOP, 1, Write_Buffer)
+                    response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_STOP, 1, Write_Buffer)
                     ' One byte more than the count is read, and storing starts at Read_Buffer(1),
                     ' so the first reply byte is never kept.
-                    response = TotalPhase.AardvarkApi.aa_i2c_read(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, byte_count + 1, Read_Buffer)
+                    response = TotalPhase.AardvarkApi.aa_i2c_read(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, byte_count + 1, Read_Buffer)
                 Else
                     response = 1
                 End If
@@ -578,7 +577,7 @@ Module md_Aardvark_RALDAREN
                     Write_3(0) = &HD2
                     Write_3(1) = CByte(byte_count)
                     If Simulation_Mode = False Then
-                        response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 2, Write_3)
+                        response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 2, Write_3)
                     Else
                         response = 1
                     End If
@@ -587,9 +586,9 @@ Module md_Aardvark_RALDAREN
                     Write_3(2) = CByte(((start_byte + 255) And 65280) / 256)
                     Write_3(0) = &HD3
                     If Simulation_Mode = False Then
-                        response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 3, Write_3)
-                        response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_STOP, 1, Write_Buffer)
-                        response = TotalPhase.AardvarkApi.aa_i2c_read(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, byte_count + 1, Read_Buffer)
+                        response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 3, Write_3)
+                        response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_STOP, 1, Write_Buffer)
+                        response = TotalPhase.AardvarkApi.aa_i2c_read(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, byte_count + 1, Read_Buffer)
                     Else
                         response = 1
                     End If
@@ -603,7 +602,7 @@ Module md_Aardvark_RALDAREN
                         Write_3(0) = &HD2
                         Write_3(1) = CByte(byte_count)
                         If Simulation_Mode = False Then
-                            response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 2, Write_3)
+                            response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 2, Write_3)
                         Else
                             response = 1
                         End If
@@ -611,9 +610,9 @@ Module md_Aardvark_RALDAREN
                         Write_3(2) = CByte(((start_byte + (2 * 255)) And 65280) / 256)
                         Write_3(0) = &HD3
                         If Simulation_Mode = False Then
-                            response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 3, Write_3)   'send page command
-                            response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_STOP, 1, Write_Buffer) 'send register pointer
-                            response = TotalPhase.AardvarkApi.aa_i2c_read(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, byte_count + 1, Read_Buffer)
+                            response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 3, Write_3)   'send page command
+                            response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_STOP, 1, Write_Buffer) 'send register pointer
+                            response = TotalPhase.AardvarkApi.aa_i2c_read(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, byte_count + 1, Read_Buffer)
                         Else
                             response = 1
                         End If
@@ -631,7 +630,7 @@ Module md_Aardvark_RALDAREN
                 If Simulation_Mode = False Then
                     Write_2(1) = CByte(page_index + 2)
                     Write_2(0) = &HD4
-                    response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 2, Write_2)
+                    response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 2, Write_2)
                     Delay(50)
                 Else
                     response = 1
@@ -644,7 +643,7 @@ Module md_Aardvark_RALDAREN
                     Write_3(2) = CByte(0)
                     Write_3(0) = &HD3
                     'start buffer
-                    response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 3, Write_3)
+                    response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 3, Write_3)
 
                     'page pointer
                     Write_3(1) = CByte(255)
@@ -653,30 +652,30 @@ Module md_Aardvark_RALDAREN
                         Write_3(index + 2) = CByte(EEPROM_GUI_Val(index, page_index, id))
                     Next index
                     ' The frame is page pointer, count 255, then 255 bytes, 257 in all.
-                    response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 257, Write_3)
+                    response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 257, Write_3)
                     'block 2#
                     Write_3(1) = CByte(255)
                     Write_3(2) = CByte(0)
                     Write_3(0) = &HD3
-                    response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 3, Write_3) 'start block 2
+                    response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 3, Write_3) 'start block 2
                     Write_3(1) = CByte(255)
                     Write_3(0) = CByte(page_pointer)
                     For index = 0 To 509 - 255
                         Write_3(index + 2) = CByte(EEPROM_GUI_Val(index + 255, page_index, id))
                     Next index
-                    response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 255 + 2, Write_3)
+                    response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 255 + 2, Write_3)
 
                     'block 3#
                     Write_3(1) = CByte(254)
                     Write_3(2) = CByte(1)
                     Write_3(0) = &HD3
-                    response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 3, Write_3) 'start block 3
+                    response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 3, Write_3) 'start block 3
                     Write_3(1) = CByte(2)
                     Write_3(0) = CByte(page_pointer)
                     For index = 0 To 511 - 510
                         Write_3(index + 2) = CByte(EEPROM_GUI_Val(index + 510, page_index, id))
                     Next index
-                    response = TotalPhase.AardvarkApi.aa_i2c_write(slave_address, empty_index, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 2 + 2, Write_3)
+                    response = TotalPhase.AardvarkApi.aa_i2c_write(adapter_handle, slave_address, TotalPhase.AardvarkI2cFlags.AA_I2C_NO_FLAGS, 2 + 2, Write_3)
                 Else
                     response = 1
                 End If
