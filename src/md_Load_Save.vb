@@ -9,7 +9,6 @@ Module md_Load_Save
         Dim CmdReg As Integer
         Dim Add As String
         Dim s(1) As String
-        Dim s_reg(1) As String
         Dim s_board(1) As String
         Dim Multiplier As String
         Dim First As Integer
@@ -23,8 +22,7 @@ Module md_Load_Save
         Add = SR.ReadLine
         Do Until Add Is Nothing  'repeat until nothing is left to be added.
             First = InStr(Add, ",")
-            s_reg(0) = Left(Add, First - 1)
-            s = Split(s_reg(0), "x")
+            s = Split(Left(Add, First - 1), "x")
             '---------------------------------------------------------------------
             'Decode Command Resigters
             CmdReg = CInt(Val("&H" & s(1) & "&"))
@@ -71,7 +69,6 @@ Module md_Load_Save
         Dim FreqReg As Integer
         Dim Add As String
         Dim s(1) As String
-        Dim Multiplier As String
         Dim First As Integer
 
         FileName = Application.StartupPath & "\Restricted\Registers\ADP1051SFList.rin"
@@ -83,8 +80,7 @@ Module md_Load_Save
         Add = SR.ReadLine
         Do Until Add Is Nothing  'repeat until nothing is left to be added.
             First = InStr(Add, ",")
-            Multiplier = Left(Add, First - 1)
-            s = Split(Multiplier, "x")
+            s = Split(Left(Add, First - 1), "x")
             FreqReg = CInt(Val("&H" & s(1) & "&"))
             Freq_Look(0, FileNum) = FreqReg
             s = Split(Add, ",")
@@ -170,13 +166,13 @@ Module md_Load_Save
         Dim NR As New StreamReader(FileName) 'Read file.
         Dim Add As String
         Dim I As Integer
-        Dim Flag As String
+        Dim field As String
         Dim Pos As Integer
         Dim s(1) As String
-        Dim new_add As Boolean
+        Dim apply_values As Boolean
         Dim reg_add As Integer
-        Dim reg_val As Integer
-        Dim command As System.Windows.Forms.Form
+        Dim reg_pointer As Integer
+        Dim child As System.Windows.Forms.Form
         Dim subform() As System.Windows.Forms.Form
         Dim nam As String
         Dim file_ver As Boolean
@@ -189,21 +185,21 @@ Module md_Load_Save
         Do Until Add Is Nothing
             If load_type = "All" Or load_type = "Cmd" Then
                 Pos = InStr(Add, "(")
-                Flag = Mid(Add, Pos + 1)
-                Pos = InStr(Flag, "h")
-                Flag = Left(Flag, Pos - 1)
-                reg_val = CInt(Val("&H" & Flag & "&"))
-                reg_add = Ext_Add_Conv(reg_val, "4G")
+                field = Mid(Add, Pos + 1)
+                Pos = InStr(field, "h")
+                field = Left(field, Pos - 1)
+                reg_pointer = CInt(Val("&H" & field & "&"))
+                reg_add = Ext_Add_Conv(reg_pointer, "4G")
                 If Reg(reg_add, 0) <> "" And Reg(reg_add, 3) = 0 Then
                     If Reg(reg_add, 1) = "RW" Or Reg(reg_add, 1) = "WO" Then
                         'check for valid address ( not a blank address or "|" )
                         Pos = InStr(Add, "=")  'Findout where the Data starts.
-                        Flag = Mid(Add, Pos + 2)
-                        Pos = InStr(Flag, "h")
-                        Flag = Left(Flag, Pos - 1)
+                        field = Mid(Add, Pos + 2)
+                        Pos = InStr(field, "h")
+                        field = Left(field, Pos - 1)
                         ' Values are only staged here. Nothing reaches the chip until Check_File
                         ' passes or the user confirms.
-                        Reg_Value_Temp(reg_add, id) = CInt(Val("&H" & Flag & "&"))
+                        Reg_Value_Temp(reg_add, id) = CInt(Val("&H" & field & "&"))
                     End If
                 End If
             End If
@@ -232,11 +228,11 @@ Module md_Load_Save
         Do Until Add Is Nothing  'repeat until nothing is left to be added.
             If load_type = "All" Or load_type = "Brd" Then
                 Pos = InStr(Add, "=")  'Findout where the Data starts.
-                Flag = Mid(Add, Pos + 2)
-                Pos = InStr(Flag, " ")
-                Flag = Left(Flag, Pos - 1)
+                field = Mid(Add, Pos + 2)
+                Pos = InStr(field, " ")
+                field = Left(field, Pos - 1)
                 ' Board entries are filled by line order, not by name.
-                Board_Temp(I, id) = Val(Flag)
+                Board_Temp(I, id) = Val(field)
             Else
                 reg_add = 0
                 Do Until reg_add > 33
@@ -256,19 +252,19 @@ Module md_Load_Save
                                          MessageBoxDefaultButton.Button1)
             Select Case DlgResult
                 Case DialogResult.OK
-                    new_add = True
+                    apply_values = True
                 Case DialogResult.Cancel
                     ' Cancelling while loading the first board closes the main window. In every
                     ' case of Cancel nothing is applied.
                     If First_Board = True Then
                         frm_Main.Close()
                     End If
-                    new_add = False
+                    apply_values = False
             End Select
         Else
-            new_add = True
+            apply_values = True
         End If
-        If new_add = True Then
+        If apply_values = True Then
             reg_add = 0
             Do Until reg_add > 511
                 If (Reg(reg_add, 1) = "RW" Or Reg(reg_add, 1) = "WO") And Reg(reg_add, 3) = 0 Then
@@ -293,10 +289,10 @@ Module md_Load_Save
                 nam = ".." & Trim(Str(Device_Address(id, 3))) _
                                       & "-" & Trim(Hex(Device_Address(id, 2))) _
                                       & "h: Setup"
-                For Each command In frm_Main.MdiChildren
-                    If command.Text = nam Then
-                        frm_Win_Navi.Del_Win(command.Text)
-                        command.Close()
+                For Each child In frm_Main.MdiChildren
+                    If child.Text = nam Then
+                        frm_Win_Navi.Del_Win(child.Text)
+                        child.Close()
                         Open_Window("Setup", id)
                         file_ver = True
                     End If
@@ -367,7 +363,7 @@ Module md_Load_Save
         Dim NR As New StreamReader(FileName) 'Read file.
         Dim Add As String
         Dim Val_Add As Integer
-        Dim Flag As String
+        Dim field As String
         Dim Pos As Integer
         Dim Reg_Add As Integer
 
@@ -375,18 +371,18 @@ Module md_Load_Save
         Add = NR.ReadLine
         Do Until Add Is Nothing 'repeat until nothing is left to be added.
             Pos = InStr(Add, "(")
-            Flag = Mid(Add, Pos + 1)
-            Pos = InStr(Flag, "h")
-            Flag = Left(Flag, Pos - 2)
-            Reg_Add = CInt(Val("&H" & Flag & "&"))
+            field = Mid(Add, Pos + 1)
+            Pos = InStr(field, "h")
+            field = Left(field, Pos - 2)
+            Reg_Add = CInt(Val("&H" & field & "&"))
             Val_Add = Ext_Add_Conv(Reg_Add, "4G")
             If Reg(Val_Add, 0) <> "" And Reg(Val_Add, 3) = 0 Then
                 If Reg(Val_Add, 1) = "RW" Or Reg(Val_Add, 1) = "WO" Then
                     Pos = InStr(Add, "=") 'Findout where the Data starts.
-                    Flag = Mid(Add, Pos + 2)
-                    Pos = InStr(Flag, "h")
-                    Flag = Left(Flag, Pos - 1)
-                    Reg_Value(Val_Add, id) = CInt(Val("&H" & Flag & "&"))
+                    field = Mid(Add, Pos + 2)
+                    Pos = InStr(field, "h")
+                    field = Left(field, Pos - 1)
+                    Reg_Value(Val_Add, id) = CInt(Val("&H" & field & "&"))
                     ' Each register is written to the chip as soon as it is read, with no staging
                     ' or cross-check.
                     Set_Data(Reg_Add, id)
@@ -421,9 +417,9 @@ Module md_Load_Save
 #Region "Read back Board Settings"
     Public Sub Load_Board_EEPROM(ByVal id As Integer)
         Dim I As Integer
+        Dim MantH As Integer
+        Dim MantL As Integer
         Dim Exp As Integer
-        Dim Man As Integer
-        Dim Sgn As Integer
         Dim DlgResult As Windows.Forms.DialogResult
 
         EEPROM(id, 179, "R", 511, 0)
@@ -433,10 +429,10 @@ Module md_Load_Save
         If EEPROM_GUI_Val(0, 1, id) = 1 And EEPROM_GUI_Val(1, 1, id) = 2 And EEPROM_GUI_Val(2, 1, id) = 3 Then
             I = 0
             Do Until I > 33
-                Exp = EEPROM_GUI_Val((I + 1) * 3, 1, id)
-                Man = EEPROM_GUI_Val((I + 1) * 3 + 1, 1, id)
-                Sgn = EEPROM_GUI_Val((I + 1) * 3 + 2, 1, id)
-                Mant_Exp("V", Board(I, id), Man, Exp, Sgn)
+                MantH = EEPROM_GUI_Val((I + 1) * 3, 1, id)
+                MantL = EEPROM_GUI_Val((I + 1) * 3 + 1, 1, id)
+                Exp = EEPROM_GUI_Val((I + 1) * 3 + 2, 1, id)
+                Mant_Exp("V", Board(I, id), MantL, MantH, Exp)
                 I = I + 1
             Loop
             frm_Tools.lblbf.Text = "ADP1051"
@@ -460,19 +456,19 @@ Module md_Load_Save
         Dim I As Integer
         Dim Multiplier As String
         Dim Manager As String
+        Dim MantH As Integer
+        Dim MantL As Integer
         Dim Exp As Integer
-        Dim Man As Integer
-        Dim sgn As Integer
 
         EEPROM_GUI_Val(0, 1, id) = 1
         EEPROM_GUI_Val(1, 1, id) = 2
         EEPROM_GUI_Val(2, 1, id) = 3
         I = 0
         Do Until I > 33
-            Mant_Exp("ME", Board(I, id), Man, Exp, sgn)
-            EEPROM_GUI_Val((I + 1) * 3, 1, id) = Exp
-            EEPROM_GUI_Val((I + 1) * 3 + 1, 1, id) = Man
-            EEPROM_GUI_Val((I + 1) * 3 + 2, 1, id) = sgn
+            Mant_Exp("ME", Board(I, id), MantL, MantH, Exp)
+            EEPROM_GUI_Val((I + 1) * 3, 1, id) = MantH
+            EEPROM_GUI_Val((I + 1) * 3 + 1, 1, id) = MantL
+            EEPROM_GUI_Val((I + 1) * 3 + 2, 1, id) = Exp
             I = I + 1
         Loop
 
@@ -511,8 +507,8 @@ Module md_Load_Save
 
     Public Sub Save_Board(ByVal FileName As String, ByVal id As Integer)
         Dim SW As New StreamWriter(FileName) 'Write file.
-        Dim SW2 As StreamReader
-        Dim file_ver As String
+        Dim SR As StreamReader
+        Dim default_path As String
         Dim Reg_Add As Integer
         Dim defpath(1) As String
 
@@ -536,15 +532,15 @@ Module md_Load_Save
         'ask if to make this the default board .nr file
         defpath(1) = ""
         defpath = Split(FileName, Application.StartupPath)
-        SW2 = New StreamReader(Application.StartupPath & "\Restricted\Board\1051.nr")
-        file_ver = SW2.ReadLine
-        SW2.Close()
-        SW2.Dispose()
+        SR = New StreamReader(Application.StartupPath & "\Restricted\Board\1051.nr")
+        default_path = SR.ReadLine
+        SR.Close()
+        SR.Dispose()
         ' There is no prompt when the file lies outside the startup folder (Split leaves the whole
         ' name) or is already the default.
         If defpath(0) <> FileName Then
             defpath(1) = Replace(defpath(1), "/", "\")
-            If defpath(1) <> file_ver Then
+            If defpath(1) <> default_path Then
                 If MsgBox("Do you want to set this file as your default initialization file?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     ' The path is stored relative, in the form Load_Default_Board appends to the
                     ' startup path.
@@ -564,12 +560,12 @@ Module md_Load_Save
     End Sub
     Public Sub Load_Board(ByVal FileName As String, ByVal id As Integer)
         Dim Add As String
-        Dim Flag As String
+        Dim field As String
         Dim Pos As Integer
         Dim Reg_Add As Integer
         Dim cnt As Integer
         Dim s(1) As String
-        Dim command As System.Windows.Forms.Form
+        Dim child As System.Windows.Forms.Form
         Dim subform() As System.Windows.Forms.Form
         Dim nam As String
 
@@ -580,12 +576,12 @@ Module md_Load_Save
 
         Do Until Add Is Nothing  'repeat until nothing is left to be added.
             Pos = InStr(Add, "=")  'Findout where the Data starts.
-            Flag = Mid(Add, Pos + 2)
-            Pos = InStr(Flag, " ")
-            Flag = Left(Flag, Pos - 1)
+            field = Mid(Add, Pos + 2)
+            Pos = InStr(field, " ")
+            field = Left(field, Pos - 1)
             ' Entries are indexed by line order, so a shorter file, such as one without entries 32
             ' and 33, leaves later entries unchanged.
-            Board(Reg_Add, id) = Val(Flag)
+            Board(Reg_Add, id) = Val(field)
             Add = NR.ReadLine
             Reg_Add = Reg_Add + 1
         Loop
@@ -596,10 +592,10 @@ Module md_Load_Save
 
 
         'close and open up the setup window
-        For Each command In frm_Main.MdiChildren
-            If command.Text = nam Then
-                frm_Win_Navi.Del_Win(command.Text)
-                command.Close()
+        For Each child In frm_Main.MdiChildren
+            If child.Text = nam Then
+                frm_Win_Navi.Del_Win(child.Text)
+                child.Close()
                 Open_Window("Setup", id)
             End If
         Next
@@ -655,9 +651,9 @@ Module md_Load_Save
         Dim PA As String
         Dim a As Integer
         Dim b As Integer
-        Dim exp As Integer
-        Dim man As Integer
-        Dim sign As Integer
+        Dim MantH As Integer
+        Dim MantL As Integer
+        Dim Exp As Integer
 
         Dim HF As New StreamWriter(FileName) 'Write file.
 
@@ -736,9 +732,9 @@ Module md_Load_Save
         ' bytes + 32 × 3. Entries 32 and 33 are not exported. Each entry's bytes are in the order
         ' Save_Board_EEPROM writes them to page B3 and Load_Board_EEPROM reads them back.
         Do Until I = 32
-            Mant_Exp("ME", Board(I, id), man, exp, sign)
-            sum = sum + man + exp + sign
-            Preamble = Preamble & rHex(exp) & rHex(man) & rHex(sign)
+            Mant_Exp("ME", Board(I, id), MantL, MantH, Exp)
+            sum = sum + MantL + MantH + Exp
+            Preamble = Preamble & rHex(MantH) & rHex(MantL) & rHex(Exp)
             I = I + 1
         Loop
         sum = 256 - sum
@@ -771,7 +767,7 @@ Module md_Load_Save
     Public Function Device_CRC(ByVal id As Integer) As Integer
         Dim Sum As Integer = 0
         Dim Reg_Add As Integer = 0
-        Dim byt As Integer
+        Dim bit_no As Integer
 
         Do Until Reg_Add > 511
             ' Only RW registers count, and the Reg(,3) flag is not tested here. The listed
@@ -781,15 +777,15 @@ Module md_Load_Save
                 ' rather than cached values.
                 Get_Data(Reg_Add, id)
                 If Reg(Reg_Add, 2) = 1 Then
-                    For byt = 0 To 7
+                    For bit_no = 0 To 7
                         ' Each term is 0 or 1, so the loops count set bits. A byte register
                         ' holding 5Ah adds 4.
-                        Sum = Sum + ((Reg_Value(Reg_Add, id) And (2 ^ byt)) / (2 ^ byt))
-                    Next byt
+                        Sum = Sum + ((Reg_Value(Reg_Add, id) And (2 ^ bit_no)) / (2 ^ bit_no))
+                    Next bit_no
                 Else
-                    For byt = 0 To 15
-                        Sum = Sum + ((Reg_Value(Reg_Add, id) And (2 ^ byt)) / (2 ^ byt))
-                    Next byt
+                    For bit_no = 0 To 15
+                        Sum = Sum + ((Reg_Value(Reg_Add, id) And (2 ^ bit_no)) / (2 ^ bit_no))
+                    Next bit_no
                 End If
 
             End If
