@@ -77,16 +77,13 @@ Module md_GUI_Enviornment
    ''' </summary>
    Public Sub Label_Refresh(ByVal Name As String)
 
-      Dim str As String
-      str = Name
-
       Dim ind As Integer
       ' With no colon, InStr returns 0, so lbl_Dev becomes empty and lbl_WinName gets the whole
       ' string.
-      ind = InStr(str, ":")
+      ind = InStr(Name, ":")
 
-      frm_Struct_Navi.lbl_Dev.Text = Left(str, ind)
-      frm_Struct_Navi.lbl_WinName.Text = Mid(str, ind + 1)
+      frm_Struct_Navi.lbl_Dev.Text = Left(Name, ind)
+      frm_Struct_Navi.lbl_WinName.Text = Mid(Name, ind + 1)
 
    End Sub
 
@@ -97,18 +94,18 @@ Module md_GUI_Enviornment
    Public Sub Open_Window(ByVal window_name As String, ByVal id As Integer)
 
       Dim is_open As Boolean = False
-      Dim obj_name As String
+      Dim caption As String
 
       Select Case window_name
          Case "Indicators"
             ' The caption is built from Device_Address(id, 3) and the hex form of
             ' Device_Address(id, 2). Values 1 and &H70 give "..1-70h: Flags and Readings". This
             ' caption is the only key used to detect an existing window.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Flags and Readings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Flags and Readings"
             ' The loop does not stop at the first match, so every child with this caption is
             ' activated.
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -118,7 +115,7 @@ Module md_GUI_Enviornment
 
                Dim child As New frm_IndFlags
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                ' The name holds the device id. Lock_Unlock closes all of a device's windows by
                ' matching this name, so it must stay id.ToString.
                child.Name = id.ToString
@@ -131,15 +128,15 @@ Module md_GUI_Enviornment
                child.Select()
                ' Registers the caption with the window navigator. Lock_Unlock later removes it by
                ' the same caption, so the two strings must match.
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "Setup"
             ' "Setup" and "Temp Setup" build the same caption. Whichever of the two is open blocks
             ' the other for that device.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Setup"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Setup"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -147,7 +144,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_Setup_Main
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -156,16 +153,16 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Form_Setup()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
 
          Case "Temp Setup"
             ' Same caption as "Setup". If frm_Setup_Main is already open for this device, it is
             ' activated instead of creating frm_Board_Setup.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Setup"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Setup"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -173,7 +170,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_Board_Setup
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -181,13 +178,13 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "Registers"
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Register Map"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Register Map"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -195,7 +192,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_Registers
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -203,13 +200,13 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "VOUT"
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: VOUT Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: VOUT Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -217,7 +214,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_VOUT
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -225,13 +222,13 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "VIN"
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: VIN Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: VIN Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -239,7 +236,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_VIN
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -247,15 +244,15 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "Monitor"
             ' The board picture with live readings. Its Flags_Readings command opens "Indicators2"
             ' beside it.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Monitor"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Monitor"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -264,7 +261,7 @@ Module md_GUI_Enviornment
 
                Dim child As New frm_Monitor_Main
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -272,15 +269,15 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "PWM_SR"
             ' Shares its caption with "PWM_SR50", so frm_PWM and frm_PWM50 cannot both be open for
             ' one device.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: PWM SR Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: PWM SR Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -289,7 +286,7 @@ Module md_GUI_Enviornment
 
                Dim child As New frm_PWM
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -298,13 +295,13 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "PWM_SR50"
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: PWM SR Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: PWM SR Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -313,7 +310,7 @@ Module md_GUI_Enviornment
 
                Dim child As New frm_PWM50
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -322,13 +319,13 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "CS1"
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: CS1 and CS3 Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: CS1 and CS3 Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -336,7 +333,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_CS1
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -344,13 +341,13 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "CS2"
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: IOUT Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: IOUT Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -358,7 +355,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_CS2_bar
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -367,15 +364,15 @@ Module md_GUI_Enviornment
                child.Width = 1000
                child.Select()
 
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "Flags"
 
             ' Shares its caption with "Flags50", so only one fault-response form opens per device.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Fault Response"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Fault Response"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -384,7 +381,7 @@ Module md_GUI_Enviornment
 
                Dim child As New frm_Flags
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -392,14 +389,14 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "Flags50"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Fault Response"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Fault Response"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -408,7 +405,7 @@ Module md_GUI_Enviornment
 
                Dim child As New frm_Flags50
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -416,13 +413,13 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "General"
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: General Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: General Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -430,7 +427,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_General
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -438,14 +435,14 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "PSOn"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: CTRL Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: CTRL Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -453,7 +450,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_PSON
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -461,14 +458,14 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "CCM"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Constant Current Mode Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Constant Current Mode Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -477,7 +474,7 @@ Module md_GUI_Enviornment
 
                Dim child As New frm_CCM
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -486,14 +483,14 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "Filter"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Filter Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Filter Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -502,7 +499,7 @@ Module md_GUI_Enviornment
 
                Dim child As New frm_Filter_New
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -511,14 +508,14 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "Scope"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Scope"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Scope"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -527,7 +524,7 @@ Module md_GUI_Enviornment
 
                Dim child As New frm_Scope
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -536,16 +533,16 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "Adaptive_Settings"
 
             ' Shares its caption with "Adaptive_Settings50", so only one adaptive dead-time form
             ' opens per device.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Adaptive Dead Time Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Adaptive Dead Time Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -554,7 +551,7 @@ Module md_GUI_Enviornment
 
                Dim child As New frm_Adaptive
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -563,14 +560,14 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "Adaptive_Settings50"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Adaptive Dead Time Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Adaptive Dead Time Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -579,7 +576,7 @@ Module md_GUI_Enviornment
 
                Dim child As New frm_Adaptive50
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -588,14 +585,14 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "SoftS"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Soft Start and Stop"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Soft Start and Stop"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -603,7 +600,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_SoftS
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -611,14 +608,14 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "PGOOD"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: PGOOD Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: PGOOD Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -626,7 +623,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_PGOOD
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -634,14 +631,14 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "Chip Password"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Chip Password"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Chip Password"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -649,7 +646,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_Pwd
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -657,14 +654,14 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "GUI Settings"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: GUI Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: GUI Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -672,7 +669,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_GUIsettings
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -680,14 +677,14 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "Reset Chip Password"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Reset Password"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Reset Password"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -695,7 +692,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_Reset
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -703,14 +700,14 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "Temperature"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Temperature Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Temperature Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -718,7 +715,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_Temp
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -726,14 +723,14 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "Trim"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Trim Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Trim Settings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -741,7 +738,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                Dim child As New frm_Trim
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -749,15 +746,15 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
          Case "Indicators2"
 
             ' Same caption as "Indicators": an already open frm_IndFlags is activated instead.
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Flags and Readings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Flags and Readings"
             For Each obj As Form In frm_Main.MdiChildren
-               If obj.Text = obj_name Then
+               If obj.Text = caption Then
                   is_open = True
                   obj.Activate()
                End If
@@ -766,7 +763,7 @@ Module md_GUI_Enviornment
 
                Dim child As New frm_IndFlags
                child.MdiParent = frm_Main
-               child.Text = obj_name
+               child.Text = caption
                child.Name = id.ToString
                child.Left = frm_Tools.Left
                child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -774,14 +771,14 @@ Module md_GUI_Enviornment
                child.Height = 524
                child.Width = 1000
                child.Select()
-               frm_Win_Navi.Add_Win(obj_name)
+               frm_Win_Navi.Add_Win(caption)
             End If
 
         Case "SyncNFlag"
 
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Sync Settings"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: Sync Settings"
             For Each obj As Form In frm_Main.MdiChildren
-                If obj.Text = obj_name Then
+                If obj.Text = caption Then
                     is_open = True
                     obj.Activate()
                 End If
@@ -789,7 +786,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                 Dim child As New frm_SyncSettings
                 child.MdiParent = frm_Main
-                child.Text = obj_name
+                child.Text = caption
                 child.Name = id.ToString
                 child.Left = frm_Tools.Left
                 child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -797,13 +794,13 @@ Module md_GUI_Enviornment
                 child.Height = 524
                 child.Width = 1000
                 child.Select()
-                frm_Win_Navi.Add_Win(obj_name)
+                frm_Win_Navi.Add_Win(caption)
             End If
 
         Case "EEPROM"
-            obj_name = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: EEPROM Access"
+            caption = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Hex(Device_Address(id, 2))) & "h: EEPROM Access"
             For Each obj As Form In frm_Main.MdiChildren
-                If obj.Text = obj_name Then
+                If obj.Text = caption Then
                     is_open = True
                     obj.Activate()
                 End If
@@ -811,7 +808,7 @@ Module md_GUI_Enviornment
             If Not is_open Then
                 Dim child As New frm_EEPROM
                 child.MdiParent = frm_Main
-                child.Text = obj_name
+                child.Text = caption
                 child.Name = id.ToString
                 child.Left = frm_Tools.Left
                 child.Top = frm_Struct_Navi.Top + frm_Struct_Navi.Height
@@ -822,7 +819,7 @@ Module md_GUI_Enviornment
                 child.Height = 524
                 child.Width = 1000
                 child.Select()
-                frm_Win_Navi.Add_Win(obj_name)
+                frm_Win_Navi.Add_Win(caption)
             End If
 
     End Select
