@@ -12,7 +12,7 @@ Partial Module md_Conversion
                                  ByVal PoleFreq As Single) As Integer
 
         'Declare
-        Dim i_Temp, Temp, Temp_Return As Single
+        Dim Au, Bu, Temp_Return As Single
         Dim Reg_Value As Integer
         Dim db_Temp As Single
         Dim Freq_Flag As Boolean = False
@@ -27,15 +27,15 @@ Partial Module md_Conversion
         End If
 
         'Calculate the zero and pole terms
-        Temp = Math.Exp(-(2 * Math.PI) * ZeroFreq / (SwitchFreq_Val(id) * 1000))
-        i_Temp = Math.Exp(-(2 * Math.PI) * PoleFreq / (SwitchFreq_Val(id) * 1000))
+        Bu = Math.Exp(-(2 * Math.PI) * ZeroFreq / (SwitchFreq_Val(id) * 1000))
+        Au = Math.Exp(-(2 * Math.PI) * PoleFreq / (SwitchFreq_Val(id) * 1000))
 
         ' Gain is in dB: 20 dB gives 10 and 0 dB gives 1.
         db_Temp = 10 ^ (gain / 20)
 
         'Max Value coversion
-        Temp_Return = db_Temp * ((Math.Cos(0.6283 - Temp)) ^ 2 + 0.00012020000000000001) ^ (1 / 2) / _
-                                ((Math.Cos(0.6283 - i_Temp)) ^ 2 + 0.00012020000000000001) ^ (1 / 2)
+        Temp_Return = db_Temp * ((Math.Cos(0.6283 - Bu)) ^ 2 + 0.00012020000000000001) ^ (1 / 2) / _
+                                ((Math.Cos(0.6283 - Au)) ^ 2 + 0.00012020000000000001) ^ (1 / 2)
 
         'Calculate the register value
         Reg_Value = Temp_Return * 256 * 0.03
@@ -534,7 +534,7 @@ Partial Module md_Conversion
     Public Function Check_File(ByVal id As Integer) As Boolean
 
         'Declare
-        Dim Exp, N_Int, Comp, Temp, Temp_Val, Reg_Val As Integer
+        Dim Exp, N_Int, Comp, Temp, Reg_Val As Integer
         Dim Temp_Return As Single
         Dim return_Val As Boolean = True
 
@@ -556,8 +556,7 @@ Partial Module md_Conversion
         N_Int = Temp_Return / (2 ^ Exp)
         Comp = Compliment("R", Exp, 5)
 
-        Temp_Val = N_Int
-        Reg_Val = Temp_Val + (Comp * 2048)
+        Reg_Val = N_Int + (Comp * 2048)
 
         'Checking
         If Reg_Val = Reg_Value_Temp(Ext_Add_Conv(217, "4G"), id) Then
@@ -574,8 +573,7 @@ Partial Module md_Conversion
         N_Int = Temp_Return / (2 ^ Exp)
         Comp = Compliment("R", Exp, 5)
 
-        Temp_Val = N_Int
-        Reg_Val = Temp_Val + (Comp * 2048)
+        Reg_Val = N_Int + (Comp * 2048)
 
         'Checking
         If Reg_Val = Reg_Value_Temp(Ext_Add_Conv(216, "4G"), id) Then
@@ -590,8 +588,7 @@ Partial Module md_Conversion
         N_Int = Temp_Return / (2 ^ Exp)
         Comp = Compliment("R", Exp, 5)
 
-        Temp_Val = N_Int
-        Reg_Val = Temp_Val + (Comp * 2048)
+        Reg_Val = N_Int + (Comp * 2048)
 
         'Checking
         If Reg_Val = Reg_Value_Temp(Ext_Add_Conv(56, "4G"), id) Then
@@ -608,8 +605,7 @@ Partial Module md_Conversion
         N_Int = Temp_Return / (2 ^ Exp)
         Comp = Compliment("R", Exp, 5)
 
-        Temp_Val = N_Int
-        Reg_Val = Temp_Val + (Comp * 2048)
+        Reg_Val = N_Int + (Comp * 2048)
 
         'Checking
         If Reg_Val = Reg_Value_Temp(Ext_Add_Conv(42, "4G"), id) Then

@@ -125,13 +125,13 @@ Partial Module md_Conversion
     End Function
 
     'Get dead time time in ns given register value
-    Public Function DTReg_2_Time(ByVal DTCMB As Integer) As Integer
+    Public Function DTReg_2_Time(ByVal reg As Integer) As Integer
         ' Values below 8 are positive 5 ns steps and values from 8 up are negative ones: 3 gives
         ' 15 ns, 10 gives -10 ns.
-        If DTCMB < 8 Then
-            DTReg_2_Time = DTCMB * 5
+        If reg < 8 Then
+            DTReg_2_Time = reg * 5
         Else
-            DTReg_2_Time = (DTCMB - 8) * (-5)
+            DTReg_2_Time = (reg - 8) * (-5)
         End If
     End Function
 
@@ -143,10 +143,7 @@ Partial Module md_Conversion
 
     'Converts Switch Frequency register value to current value
     Public Function SF_Conversion(ByVal reg As Integer, ByVal id As Integer) As Single
-        Dim Period, Rpt_Rate As Single
-        Rpt_Rate = Freq_Look(1, reg)
-        Period = (1 / Freq_Look(2, reg)) * 1000
-        SF_Conversion = Period
+        SF_Conversion = (1 / Freq_Look(2, reg)) * 1000
     End Function
 
     'Converts Auto Frequency register value to current value
@@ -210,9 +207,7 @@ Partial Module md_Conversion
 
     'Convert over current protection Cycle skipping register value into user understandable form.
     Public Function CS1OCP_Conversion(ByVal reg_val As Integer, ByVal id As Integer) As String
-        Dim Temp As Integer
-        Temp = 1 + (8 * reg_val)
-        CS1OCP_Conversion = Str(Math.Round(IPI_Nom(0, id) * ((Temp / 256)) * 1.58, 2)) & " A"
+        CS1OCP_Conversion = Str(Math.Round(IPI_Nom(0, id) * ((1 + (8 * reg_val)) / 256) * 1.58, 2)) & " A"
     End Function
 
     'Convert Flyback current sense register value into user understandable form
@@ -222,11 +217,11 @@ Partial Module md_Conversion
 
     Public Function Mod_Threshold_Conversion(ByVal reg_val As Integer, ByVal id As Integer) As String
         Dim Temp_Value As Single
-        Dim Full_Bridge As Integer
+        Dim BridgeCount As Integer
 
         ' A full-bridge configuration halves the time. Above 625 kHz no band matches and the
         ' result is 0ns.
-        Full_Bridge = IIf(Board_Conf(2, id) = True, 2, 1)
+        BridgeCount = IIf(Board_Conf(2, id) = True, 2, 1)
         'Ranges from 97kHz - 390.6kHz
         If SwitchFreq_Val(id) < 97.7 Then
             Temp_Value = reg_val * 80
@@ -237,7 +232,7 @@ Partial Module md_Conversion
         ElseIf SwitchFreq_Val(id) <= 625 Then
             Temp_Value = reg_val * 10
         End If
-        Temp_Value = Temp_Value / Full_Bridge
+        Temp_Value = Temp_Value / BridgeCount
         Mod_Threshold_Conversion = Temp_Value & "ns"
     End Function
 
@@ -441,7 +436,7 @@ Partial Module md_Conversion
         temp_reg_val = IIf(temp < 255, temp + 1, temp - 1)
         I2C(id, &HFE14, "W", 7, 0, temp_reg_val)
         I2C(id, &HFE14, "R", 7, 0, temp_reg_val2)
-        Unlock(id) = IIf(temp_reg_val = temp_reg_val2, True, False)
+        Unlock(id) = (temp_reg_val = temp_reg_val2)
         I2C(id, &HFE14, "W", 7, 0, temp)
     End Sub
 
@@ -616,7 +611,7 @@ Partial Module md_Conversion
 
     Public Function Reg_2_LFGain(ByVal reg As Integer, ByVal id As Integer) As Single
         Dim n As Integer
-        Dim LL As Single
+        Dim LF_Gain As Single
         Dim test_SF As Boolean = False
         ' A stored 6250 is swapped for 48.828125 only for this calculation and put back before
         ' returning. Any exit path added here must restore it too.
@@ -640,9 +635,9 @@ Partial Module md_Conversion
             n = 8
         End If
         ' Example: reg 1 at 100 kHz gives n = 2 and 20*Log10(100000 / (202.24*2*2*PI)) ≈ 31.9 dB.
-        LL = (20 * Math.Log10(reg * SwitchFreq_Val(id) * 1000 / (202.24 * n * 2 * Math.PI)))
+        LF_Gain = (20 * Math.Log10(reg * SwitchFreq_Val(id) * 1000 / (202.24 * n * 2 * Math.PI)))
         If test_SF = True Then SwitchFreq_Val(id) = 6250
-        Reg_2_LFGain = LL
+        Reg_2_LFGain = LF_Gain
     End Function
 
     'Converts Modulation value to current value
