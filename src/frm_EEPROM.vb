@@ -3,14 +3,14 @@ Public Class frm_EEPROM
     ''' Offset from combo index to page slot, so the first item maps to slot 2 here and 180 in
     ''' EEPROM calls.
     ''' </summary>
-    Dim p As Integer = 2
+    Dim Page_Offset As Integer = 2
 
     Private Sub txbx_Input_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txbx_Input.TextChanged
         ' Empty text, left by Clear or by deleting every character, zeroes buffer and list
         ' through Clear's handler.
         If txbx_Input.Text <> "" Then
             lbl_char.Text = Str(512 - txbx_Input.TextLength) + " Characters left"
-            Dim Text As String = txbx_Input.Text
+            Dim input As String = txbx_Input.Text
             lv_dec.Items.Clear()
             Dim i As Integer
             For i = 1 To 512
@@ -20,11 +20,11 @@ Public Class frm_EEPROM
                 If i > txbx_Input.TextLength Then
                     data = 0
                 Else
-                    data = Asc(Mid(Text, i, 1))
+                    data = Asc(Mid(input, i, 1))
                 End If
                 ' Me.Name must hold the numeric device ID, since the designer's "frm_EEPROM" would
                 ' make CInt throw.
-                EEPROM_GUI_Val(i - 1, cmb_Page.SelectedIndex + p, CInt(Me.Name)) = data
+                EEPROM_GUI_Val(i - 1, cmb_Page.SelectedIndex + Page_Offset, CInt(Me.Name)) = data
                 lvitm = lv_dec.Items.Add(CStr(i - 1))
                 lvitm.SubItems.Add(CStr(data))
             Next
@@ -55,25 +55,25 @@ Public Class frm_EEPROM
         Dim i As Integer
         For i = 1 To 512
             Dim lvitm As ListViewItem
-            EEPROM_GUI_Val(i - 1, cmb_Page.SelectedIndex + p, CInt(Me.Name)) = 0
+            EEPROM_GUI_Val(i - 1, cmb_Page.SelectedIndex + Page_Offset, CInt(Me.Name)) = 0
             lvitm = lv_dec.Items.Add(CStr(i - 1))
             lvitm.SubItems.Add(CStr(0))
         Next
     End Sub
     Private Sub Get_Data()
-        EEPROM(CInt(Me.Name), cmb_Page.SelectedIndex + p + 178, "R", 511, 0)
+        EEPROM(CInt(Me.Name), cmb_Page.SelectedIndex + Page_Offset + 178, "R", 511, 0)
     End Sub
     Private Sub Display_Data()
         Dim i As Integer
         lv_dec.Items.Clear()
-        Dim Val As Integer
+        Dim data As Integer
         Dim txt As String = ""
         For i = 1 To 512
             Dim lvitm As ListViewItem
-            Val = EEPROM_GUI_Val(i - 1, cmb_Page.SelectedIndex + p, CInt(Me.Name))
-            txt = txt + Chr(Val)
+            data = EEPROM_GUI_Val(i - 1, cmb_Page.SelectedIndex + Page_Offset, CInt(Me.Name))
+            txt = txt + Chr(data)
             lvitm = lv_dec.Items.Add(CStr(i - 1))
-            lvitm.SubItems.Add(CStr(Val))
+            lvitm.SubItems.Add(CStr(data))
         Next
 
         ' The padding makes this 512 characters, and TextChanged writes the same values back.
@@ -92,8 +92,8 @@ Public Class frm_EEPROM
 
     Private Sub cmb_Apply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_Apply.Click
         Set_Val("Unlock EEPROM", CInt(Me.Name))
-        EEPROM(CInt(Me.Name), cmb_Page.SelectedIndex + p + 178, "Re", 511, 0)
-        EEPROM(CInt(Me.Name), cmb_Page.SelectedIndex + p + 178, "W", 511, 0)
+        EEPROM(CInt(Me.Name), cmb_Page.SelectedIndex + Page_Offset + 178, "Re", 511, 0)
+        EEPROM(CInt(Me.Name), cmb_Page.SelectedIndex + Page_Offset + 178, "W", 511, 0)
         ' Reread so the window shows what the device holds, then lock last.
         Get_Data()
         Display_Data()

@@ -2,8 +2,8 @@ Public Class frm_Reset
     ''' <summary>
     ''' 0 while the old password is being entered, 1 while the new one is being entered.
     ''' </summary>
-    Dim temp_case As Integer
-    Dim temp_pwd As Integer
+    Dim Pwd_Step As Integer
+    Dim Old_Pwd As Integer
 
     Private Sub frm_Reset_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Label_Refresh(Me.Text)
@@ -20,7 +20,7 @@ Public Class frm_Reset
         txb_num.Text = ""
         txb_num.Left = (Me.Width - txb_num.Width) / 2
         lbl_warn.Visible = False
-        temp_case = 0
+        Pwd_Step = 0
         lbl_name.Text = "Enter Old Chip Password"
         lbl_name.Left = (Me.Width - lbl_name.Width) / 2
     End Sub
@@ -55,7 +55,7 @@ Public Class frm_Reset
             Case "enter"
                 ' Enter with no digit is ignored at either step, so nothing is sent.
                 If txb_num.Text = "" Then Exit Select
-                If temp_case = 0 Then
+                If Pwd_Step = 0 Then
                     ' Spaces are stripped and the four digits are read as hex, so the display "1 2
                     ' A B" becomes &H12AB (4779).
                     Chip_Password(0, CInt(Me.Name)) = CInt("&H" & Replace(txb_num.Text, " ", ""))
@@ -71,18 +71,18 @@ Public Class frm_Reset
                             Chip_Password(0, CInt(Me.Name)) = Chip_Password(0, CInt(Me.Name)) + 1
                         End If
                         lbl_warn.Visible = False
-                        temp_case = 1
-                        temp_pwd = CInt("&H" & Replace(txb_num.Text, " ", ""))
+                        Pwd_Step = 1
+                        Old_Pwd = CInt("&H" & Replace(txb_num.Text, " ", ""))
                         txb_num.Text = ""
                         lbl_name.Text = "Enter New Chip Password"
                         Get_Val("Chip Password Flag", CInt(Me.Name))
                     Else
                         lbl_warn.Visible = True
                     End If
-                ElseIf temp_case = 1 Then
+                ElseIf Pwd_Step = 1 Then
                     ' The old password is sent first, then the new one, both through "Change
                     ' Password"; this order must be kept.
-                    Chip_Password(0, CInt(Me.Name)) = temp_pwd
+                    Chip_Password(0, CInt(Me.Name)) = Old_Pwd
                     Set_Val("Change Password", CInt(Me.Name))
                     Chip_Password(0, CInt(Me.Name)) = CInt("&H" & Replace(txb_num.Text, " ", ""))
                     Set_Val("Change Password", CInt(Me.Name))
