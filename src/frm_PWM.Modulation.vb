@@ -46,12 +46,12 @@ Partial Public Class frm_PWM
         valh = 0
         vall = 0
         Dim outn As Integer
-        Dim val_i As Integer = 0
-        Dim val_z As Integer = 0
-        Dim val_n As Integer = 0
+        Dim mod_bit As Integer = 0
+        Dim vsb_bit As Integer = 0
+        Dim adt_bit As Integer = 0
         outn = 0
         If (mod_on = True) Then
-            val_i = 1
+            mod_bit = 1
             ' A set sign puts the full MHT span on the negative side (vall), and a clear sign puts
             ' it on the positive side (valh), never both.
             If (mod_sign = True) Then
@@ -67,7 +67,7 @@ Partial Public Class frm_PWM
         If (vs_on = True) Then
             valh = valh + CSng(VSBM(1, CInt(Name)) / 1000)
             vall = vall + CSng(VSBM(1, CInt(Name)) / 1000)
-            val_z = 1
+            vsb_bit = 1
         End If
         ' ADT counts only when both the threshold and the value are non-zero. A positive dtval
         ' widens valh and a negative one widens vall by its magnitude, so dtval = -250 adds 0.25
@@ -78,11 +78,11 @@ Partial Public Class frm_PWM
             Else
                 vall = vall + CSng(Abs(dtval / 1000))
             End If
-            val_n = 1
+            adt_bit = 1
         End If
         ' Worked value: modulation on, VSB off and ADT on gives 1 + 0 + 4 = 5, which sets lbl to
         ' "M + ADT".
-        outn = val_i + (val_z * 2) + (val_n * 4)
+        outn = mod_bit + (vsb_bit * 2) + (adt_bit * 4)
         Select Case outn
             Case 0
                 lbl = ""
@@ -118,7 +118,7 @@ Partial Public Class frm_PWM
             ' floored at 2.
             If (mod_on = True And mod2_on = True) Then
                 If (mod_sign = False And mod2_sign = True) Then
-                    recalc = CSng(t2 - t1) / 2
+                    recalc = (t2 - t1) / 2
                     If (t1mp > recalc + t1) Then t1mp = recalc + t1
                     If (t2mm < t2 - recalc) Then t2mm = t2 - recalc
                 End If
@@ -136,7 +136,7 @@ Partial Public Class frm_PWM
             ' The same rules, mirrored for the case where edge 1 is not before edge 2.
             If (mod_on = True And mod2_on = True) Then
                 If (mod_sign = True And mod2_sign = False) Then
-                    recalc = CSng(t1 - t2) / 2
+                    recalc = (t1 - t2) / 2
                     If (t2mp > recalc + t2) Then t2mp = recalc + t2
                     If (t1mm < t1 - recalc) Then t1mm = t1 - recalc
                 End If
@@ -166,7 +166,7 @@ Partial Public Class frm_PWM
         If (t1 < t2) Then
             If (mod_on = True And mod2_on = True) Then
                 If (mod_sign = False And mod2_sign = True) Then
-                    recalc = CSng(t2 - t1) / 2
+                    recalc = (t2 - t1) / 2
                     If (t1mp > recalc + t1) Then t1mp = recalc + t1
                     If (t2mm < t2 - recalc) Then t2mm = t2 - recalc
                 End If
@@ -181,7 +181,7 @@ Partial Public Class frm_PWM
         Else
             If (mod_on = True And mod2_on = True) Then
                 If (mod_sign = True And mod2_sign = False) Then
-                    recalc = CSng(t1 - t2) / 2
+                    recalc = (t1 - t2) / 2
                     If (t2mp > recalc + t2) Then t2mp = recalc + t2
                     If (t1mm < t1 - recalc) Then t1mm = t1 - recalc
                 End If

@@ -101,7 +101,7 @@ Partial Public Class frm_PWM
         ' Stores the text of the selected item. An index of 1 gives VSBM(0)=0 and so Items(1); an
         ' index of 0 gives VSBM(0)=1 and so Items(0). With no selection (-1) VSBM(0) is 1 and
         ' Items(0) is stored. cmb_VSBT must hold at least two items.
-        VSBM(1, CInt(Me.Name)) = cmb_VSBT.Items(IIf(CInt(VSBM(0, CInt(Me.Name))) = 0, 1, 0))
+        VSBM(1, CInt(Me.Name)) = cmb_VSBT.Items(IIf(VSBM(0, CInt(Me.Name)) = 0, 1, 0))
         ' The mode change goes through Setup_Mod. Unlike the segment handlers, this one does not
         ' set Variable_Change here.
         Setup_Mod()

@@ -245,14 +245,14 @@ Partial Public Class frm_PWM
                 Topology_Settings()
             Else
                 Select Case MessageBox.Show("The settings you have changed have not been applied to the GUI, Apply Settings now?", "Warning", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
-                    ' Case 6 is DialogResult.Yes: pending edits are applied before the presets
-                    ' overwrite them, so they are not lost.
-                    Case 6
+                    ' Pending edits are applied before the presets overwrite them, so they are not
+                    ' lost.
+                    Case Windows.Forms.DialogResult.Yes
                         Apply_Changes()
                         Topology_Settings()
-                    ' Case 7 is DialogResult.No: pending edits are discarded and the presets load.
-                    ' Cancel matches no case, so neither the edits nor the presets are loaded.
-                    Case 7
+                    ' No discards pending edits and the presets load. Cancel matches no case, so
+                    ' neither the edits nor the presets are loaded.
+                    Case Windows.Forms.DialogResult.No
                         Topology_Settings()
                 End Select
             End If

@@ -235,14 +235,14 @@ Partial Public Class frm_PWM
         X_2_Time = Math.Round(X_2_Time, 3)
     End Function
     Public Sub Setup_Label(ByVal label As String)
-        Dim freq, val As Integer
+        Dim period_ns, val As Integer
 
         Select Case label
             Case "SF"
                 ' The Integer assignments round at each step. For example, SwitchFreq_Val = 300
                 ' gives 3333, then 667, then 3335, which is shown as "3.335 us".
-                freq = (1000000 / SwitchFreq_Val(Me.Name))
-                val = freq / 5
+                period_ns = (1000000 / SwitchFreq_Val(Me.Name))
+                val = period_ns / 5
                 val *= 5
                 lbl_SF.Text = val / 1000 & " us"
         End Select

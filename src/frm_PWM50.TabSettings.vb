@@ -234,7 +234,7 @@ Partial Public Class frm_PWM50
     '*****Soft Switching Delay*****
     Private Sub cmb_dly_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_dly.SelectedIndexChanged
         ' SelectedIndex is -1 when nothing is selected, and that -1 is stored as is.
-        SR_Delay(CInt(Name)) = CInt(cmb_dly.SelectedIndex)
+        SR_Delay(CInt(Name)) = cmb_dly.SelectedIndex
         Variable_Change = True
         btn_Apply.BackgroundImage = frm_Main.imlst_Buttons.Images(0)    'Apply Button Is Not Greyed
     End Sub
@@ -245,7 +245,7 @@ Partial Public Class frm_PWM50
 
     Private Sub cmb_ts_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_ts.SelectedIndexChanged
         ' A cleared selection stores -1 here as well.
-        PS_Threshold(CInt(Name)) = CInt(cmb_ts.SelectedIndex)
+        PS_Threshold(CInt(Name)) = cmb_ts.SelectedIndex
         Variable_Change = True
         btn_Apply.BackgroundImage = frm_Main.imlst_Buttons.Images(0)    'Apply Button Is Not Greyed
     End Sub
