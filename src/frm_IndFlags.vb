@@ -533,7 +533,7 @@ Public Class frm_IndFlags
         End If
     End Sub
 
-    Private Sub btn_Close_MouseLeave_2(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Close.MouseLeave
+    Private Sub btn_Close_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Close.MouseLeave
         Panel2.Focus()
     End Sub
 End Class

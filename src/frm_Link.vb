@@ -83,8 +83,7 @@ Partial Public Class frm_Link
     End Sub
 
     Public Sub frm_Link_Setup()
-        Dim i, j As Integer
-        j = 0
+        Dim i As Integer
         If No_of_Aardvark > 0 Then
             If Num_Dev = 1 Then
                 swf_Link.GotoFrame(2)
@@ -103,8 +102,7 @@ Partial Public Class frm_Link
                 ' that becomes Global_ID on selection.
                 For i = 0 To Num_Dev - 1
 
-                    cmb_MultiDev.Items.Insert(j, ".." & Str(Device_Address(i, 3)) & " - " & Hex(Device_Address(i, 2)) & " h")
-                    j = j + 1
+                    cmb_MultiDev.Items.Insert(i, ".." & Str(Device_Address(i, 3)) & " - " & Hex(Device_Address(i, 2)) & " h")
                 Next
                 cmb_MultiDev.Text = cmb_MultiDev.Items(0)
             End If
@@ -158,18 +156,17 @@ Partial Public Class frm_Link
 #Region "EEPROM Button"
 
     Private Sub btn_EEPROM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_EEPROM.Click
-        Dim Temp As Boolean
-        Dim MsgBoxResult As System.Windows.Forms.DialogResult
-        MsgBoxResult = MessageBox.Show("You are about to update the EEPROM, please make sure your power supply is not running. Do you want to continue?", "Warning", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
-        If (MsgBoxResult = DialogResult.Yes) Then
+        Dim answer As System.Windows.Forms.DialogResult
+        answer = MessageBox.Show("You are about to update the EEPROM, please make sure your power supply is not running. Do you want to continue?", "Warning", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+        If (answer = DialogResult.Yes) Then
             ' Order matters: EEPROM is unlocked, updated, then board settings are saved, and only
             ' then is it locked again.
-            Temp = Set_Val("Unlock EEPROM", Selected_ID)
-            Temp = Set_Val("Update EEPROM", Selected_ID)
+            Call Set_Val("Unlock EEPROM", Selected_ID)
+            Call Set_Val("Update EEPROM", Selected_ID)
             ' Waits after the update before the board-settings write follows.
             Delay(50)
             Save_Board_EEPROM(Selected_ID)
-            Temp = Set_Val("Lock EEPROM", Selected_ID)
+            Call Set_Val("Lock EEPROM", Selected_ID)
             btn_EEPROM.BackgroundImage = frm_Main.imlst_EEPROM.Images(1)
         End If
     End Sub
@@ -196,24 +193,17 @@ Partial Public Class frm_Link
                 If Unlock(Global_ID) Then
                     Call Set_Val("Lock", Global_ID)
                     Call Unlock_Test(Global_ID)
-                    Unlock(Global_ID) = 0
+                    Unlock(Global_ID) = False
                 Else
                     Call Set_Val("Unlock", Global_ID)
                     Call Unlock_Test(Global_ID)
-                    Unlock(Global_ID) = 1
+                    Unlock(Global_ID) = True
                 End If
                 ' Image 1 stands for unlocked, image 0 for locked.
                 btn_Unlock.BackgroundImage = frm_Main.imlst_Unlock.Images(IIf(Unlock(Global_ID), 1, 0))
             Else
-                Dim Str(6) As String
-                Str(0) = "The Device "
-                Str(1) = Hex(Device_Address(Global_ID, 2))
-                Str(2) = "h, connected to Aardvark - "
-                Str(3) = Device_Address(Global_ID, 1) & ", is now locked."
-                Str(4) = Environment.NewLine
-                Str(5) = "Unlock the part now?"
-                Dim MsgBoxResult As System.Windows.Forms.DialogResult = MessageBox.Show(Str(0) & Str(1) & Str(2) & Str(3) & Str(4) & Str(5), "Chip Password", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
-                If MsgBoxResult = DialogResult.Yes Then
+                Dim answer As System.Windows.Forms.DialogResult = MessageBox.Show("The Device " & Hex(Device_Address(Global_ID, 2)) & "h, connected to Aardvark - " & Device_Address(Global_ID, 1) & ", is now locked." & Environment.NewLine & "Unlock the part now?", "Chip Password", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+                If answer = DialogResult.Yes Then
                     Call Open_Window("Chip Password", Global_ID)
                 End If
             End If
@@ -221,24 +211,10 @@ Partial Public Class frm_Link
             ' In write protect with Chip_Password(1, ...) equal to 1 the user is only told, with
             ' no way out from here.
             If Chip_Password(1, Global_ID) = 1 Then
-                Dim Str(4) As String
-                Str(0) = "The Device "
-                Str(1) = Hex(Device_Address(Global_ID, 2))
-                Str(2) = "h, connected to Aardvark - "
-                Str(3) = Device_Address(Global_ID, 1)
-                Str(4) = ", is now on Write Protect mode."
-                MessageBox.Show(Str(0) & Str(1) & Str(2) & Str(3) & Str(4), "Write Protect mode", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+                MessageBox.Show("The Device " & Hex(Device_Address(Global_ID, 2)) & "h, connected to Aardvark - " & Device_Address(Global_ID, 1) & ", is now on Write Protect mode.", "Write Protect mode", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
             Else
-                Dim Str(6) As String
-                Str(0) = "The Device "
-                Str(1) = Hex(Device_Address(Global_ID, 2))
-                Str(2) = "h, connected to Aardvark - "
-                Str(3) = Device_Address(Global_ID, 1)
-                Str(4) = ", is now on Write Protect mode."
-                Str(5) = Environment.NewLine
-                Str(6) = "Disable the mode now?"
-                Dim MsgBoxResult As System.Windows.Forms.DialogResult = MessageBox.Show(Str(0) & Str(1) & Str(2) & Str(3) & Str(4) & Str(5) & Str(6), "Write Protect mode", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
-                If MsgBoxResult = DialogResult.Yes Then
+                Dim answer As System.Windows.Forms.DialogResult = MessageBox.Show("The Device " & Hex(Device_Address(Global_ID, 2)) & "h, connected to Aardvark - " & Device_Address(Global_ID, 1) & ", is now on Write Protect mode." & Environment.NewLine & "Disable the mode now?", "Write Protect mode", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+                If answer = DialogResult.Yes Then
                     Call Open_Window("Chip Password", Global_ID)
                 End If
             End If

@@ -8,7 +8,7 @@ Public Class frm_Struct_Navi
         swf_Struct_Navi.Movie = Application.StartupPath & "\Restricted\SWF\Struct_Navi.swf"
     End Sub
 
-    Private Sub swf_Struct_Navi_FSCommand1(ByVal sender As Object, ByVal e As AxShockwaveFlashObjects._IShockwaveFlashEvents_FSCommandEvent) Handles swf_Struct_Navi.FSCommand
+    Private Sub swf_Struct_Navi_FSCommand(ByVal sender As Object, ByVal e As AxShockwaveFlashObjects._IShockwaveFlashEvents_FSCommandEvent) Handles swf_Struct_Navi.FSCommand
         ' Each case must match the command string the Flash movie sends exactly; unmatched
         ' commands are ignored.
         Select Case e.command

@@ -183,7 +183,7 @@ Public Class frm_Tools
 
         ' The flip must come after the assignments, or the controls would take the new value
         ' instead of the current one.
-        File_Detail = IIf(File_Detail = True, False, True)
+        File_Detail = Not File_Detail
 
     End Sub
 
@@ -282,7 +282,7 @@ Public Class frm_Tools
     ''' Hex generation is refused while the part is locked, with the same warning as the load
     ''' handlers.
     ''' </summary>
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Hex.Click
+    Private Sub btn_Hex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Hex.Click
 
         If Part_Lock(Global_ID) = 0 Then
 

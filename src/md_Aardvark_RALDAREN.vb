@@ -221,7 +221,7 @@ Module md_Aardvark_RALDAREN
 
         No_of_Aardvark = Dev_Count
         ' No chip added means simulation.
-        Simulation_Mode = IIf(Num_Dev = 0, True, False)
+        Simulation_Mode = (Num_Dev = 0)
 
         If Simulation_Mode Then
         Else
