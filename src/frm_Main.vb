@@ -63,9 +63,9 @@ Public Class frm_Main
 
     Private Sub FrmMain_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F1 Or e.KeyCode = Keys.F2 Or e.KeyCode = Keys.F3 Or e.KeyCode = Keys.F4 Or e.KeyCode = Keys.F5 Or e.KeyCode = Keys.F6 Or e.KeyCode = Keys.F7 Or e.KeyCode = Keys.F8 Then
-            ' Keys open a window only when W_Protect is False and Chip_Password(1, ...) returns 1.
+            ' Keys open a window only when W_Protect is 0 and Chip_Password(1, ...) returns 1.
             ' Otherwise a message gives the device address in hex and its adapter.
-            If W_Protect(Global_ID) = False Then
+            If W_Protect(Global_ID) = 0 Then
                 If Chip_Password(1, Global_ID) = 1 Then
                     If e.KeyCode = Keys.F1 Then Open_Window("Setup", Global_ID)
                     ' Any Dev_Type other than "ADP1051" opens the "50" variant of the window.

@@ -301,9 +301,8 @@ Partial Public Class frm_PWM50
 
     Private Sub btn_Apply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Apply.Click
         Call Apply_Changes()
-        ' Assigning Nothing to a Boolean stores False, so the next preset load runs without a
-        ' prompt.
-        Variable_Change = Nothing
+        ' The next preset load runs without a prompt.
+        Variable_Change = False
 
         ' The button image is taken from index 1 of frm_Main.imlst_Buttons, so that list must hold
         ' at least two images.

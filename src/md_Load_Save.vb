@@ -362,30 +362,30 @@ Module md_Load_Save
     Public Sub Load_Reg(ByVal FileName As String, ByVal id As Integer)
         Dim NR As New StreamReader(FileName) 'Read file.
         Dim Add As String
-        Dim Val_Add As Integer
+        Dim Reg_Add As Integer
         Dim field As String
         Dim Pos As Integer
-        Dim Reg_Add As Integer
+        Dim reg_pointer As Integer
 
-        Val_Add = 0
+        Reg_Add = 0
         Add = NR.ReadLine
         Do Until Add Is Nothing 'repeat until nothing is left to be added.
             Pos = InStr(Add, "(")
             field = Mid(Add, Pos + 1)
             Pos = InStr(field, "h")
             field = Left(field, Pos - 2)
-            Reg_Add = CInt(Val("&H" & field & "&"))
-            Val_Add = Ext_Add_Conv(Reg_Add, "4G")
-            If Reg(Val_Add, 0) <> "" And Reg(Val_Add, 3) = 0 Then
-                If Reg(Val_Add, 1) = "RW" Or Reg(Val_Add, 1) = "WO" Then
+            reg_pointer = CInt(Val("&H" & field & "&"))
+            Reg_Add = Ext_Add_Conv(reg_pointer, "4G")
+            If Reg(Reg_Add, 0) <> "" And Reg(Reg_Add, 3) = 0 Then
+                If Reg(Reg_Add, 1) = "RW" Or Reg(Reg_Add, 1) = "WO" Then
                     Pos = InStr(Add, "=") 'Findout where the Data starts.
                     field = Mid(Add, Pos + 2)
                     Pos = InStr(field, "h")
                     field = Left(field, Pos - 1)
-                    Reg_Value(Val_Add, id) = CInt(Val("&H" & field & "&"))
+                    Reg_Value(Reg_Add, id) = CInt(Val("&H" & field & "&"))
                     ' Each register is written to the chip as soon as it is read, with no staging
                     ' or cross-check.
-                    Set_Data(Reg_Add, id)
+                    Set_Data(reg_pointer, id)
                 End If
             End If
             Add = NR.ReadLine
@@ -615,12 +615,12 @@ Module md_Load_Save
 
     Private Sub Get_Data(ByVal regadd As Integer, ByVal id As Integer)
         Dim Data As Integer
-        Dim Loc As Integer
+        Dim high_bit As Integer
 
         ' This is the index of the top bit: 7 for a one-byte register, 15 for a two-byte one.
-        Loc = ((8 * Reg(regadd, 2)) - 1)
+        high_bit = ((8 * Reg(regadd, 2)) - 1)
 
-        I2C(id, regadd, "R", Loc, 0, Data)
+        I2C(id, regadd, "R", high_bit, 0, Data)
 
         Reg_Value(regadd, id) = Data
 
@@ -628,13 +628,13 @@ Module md_Load_Save
 
     Private Sub Set_Data(ByVal regadd As Integer, ByVal id As Integer)
         Dim Reg_Add As Integer
-        Dim Loc As Integer
+        Dim high_bit As Integer
         Dim DataSet As Integer
 
         Reg_Add = Ext_Add_Conv(regadd, "4G")
-        Loc = ((8 * Reg(Reg_Add, 2)) - 1)
+        high_bit = ((8 * Reg(Reg_Add, 2)) - 1)
         DataSet = Reg_Value(Reg_Add, id)
-        I2C(id, regadd, "W", Loc, 0, DataSet)
+        I2C(id, regadd, "W", high_bit, 0, DataSet)
 
     End Sub
 
