@@ -1,10 +1,6 @@
 Partial Public Class frm_PWM
     Inherits System.Windows.Forms.Form
 
-#Region "DECLARATIONS"
-#End Region
-
-
 #Region "TOPOLOGY SETTINGS"
     ''' <summary>
     ''' Loads the preset timing, enable and frequency values for this form, keyed by Me.Name. An

@@ -1,14 +1,6 @@
 Partial Public Class frm_PWM50
     Inherits System.Windows.Forms.Form
 
-#Region "Variables"
-
-    '*****Used for graying Apply*****
-
-    '*****Used for button animations*****
-
-#End Region
-
 #Region "Stand Alone Functions"
 
     '*****Button Hover When Mouse Moves Over The Button*****

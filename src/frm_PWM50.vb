@@ -52,10 +52,12 @@ Partial Class frm_PWM50
     Friend WithEvents Label94 As System.Windows.Forms.Label
     Friend WithEvents ckb_A_TR As System.Windows.Forms.CheckBox
 
+    '*****Used for graying Apply*****
     ''' <summary>
     ''' Reads False from construction until first assigned.
     ''' </summary>
     Private Variable_Change As Boolean
+    '*****Used for button animations*****
     ''' <summary>
     ''' These three Image fields start as Nothing and stay so until assigned. Any code that draws or
     ''' reads them must expect Nothing.
