@@ -3,10 +3,10 @@ Imports TotalPhase, System.Math
 Partial Public Class frm_PWM
     Inherits System.Windows.Forms.Form
 
-#Region " SPI_Control "
+#Region " Buttons "
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     '                                                          '
-    '                       SPI_Control                        '
+    '                         Buttons                          '
     '                                                          '
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Private Sub btn_Apply_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Apply.MouseLeave
@@ -88,10 +88,10 @@ Partial Public Class frm_PWM
     End Sub
 #End Region
 
-#Region " Vsync_Delay "
+#Region " Volt_Second_Balance "
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     '                                                          '
-    '                    Vsync_Delay                           '
+    '                   Volt_Second_Balance                    '
     '                                                          '
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Private Sub cmb_VSBT_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_VSBT.SelectedIndexChanged
@@ -160,10 +160,10 @@ Partial Public Class frm_PWM
     End Sub
 #End Region
 
-#Region " Vsync_Segments "
+#Region " Negative_VSB "
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     '                                                          '
-    '                   Vsync_Segments                         '
+    '                       Negative_VSB                       '
     '                                                          '
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
 
@@ -256,10 +256,10 @@ Partial Public Class frm_PWM
     End Sub
 #End Region
 
-#Region " Blocking_Control "
+#Region " Open_Loop "
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     '                                                          '
-    '                    Blocking_Control                      '
+    '                        Open_Loop                         '
     '                                                          '
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Private Sub ckbx_AFBOP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbx_AFBOP.CheckedChanged
