@@ -237,10 +237,9 @@ Module md_Get_Set
             Case "Write Protect U"
                 ok = Wr(id, &H10, 7, 0, 0)
                 If ok Then W_Protect(id) = 0
-            Case "Chip Password", "Chip Password Lock"              ' a wrong value locks again
-                ok = Wr(id, &HD7, 15, 0, Chip_Password(0, id))
-            Case "Change Password"
-                ' frm_Reset sends its own device's value: old password first, then the new one.
+            Case "Chip Password", "Chip Password Lock", "Change Password"
+                ' A wrong value locks again. frm_Reset sends "Change Password" for its own device:
+                ' old password first, then the new one.
                 ok = Wr(id, &HD7, 15, 0, Chip_Password(0, id))
             Case "Unlock", "Lock"                                   ' TRIM_PASSWORD: &HFF unlocks
                 ok = Wr(id, &HD6, 7, 0, IIf(name = "Unlock", &HFF, 0))
