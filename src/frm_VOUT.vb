@@ -75,7 +75,7 @@ Partial Public Class frm_VOUT
         Else
             ' Maps trim onto a 415-unit span ending at 479. Trim 6 with max 12 gives 479 - 208 =
             ' 271. This uses the clamped trim, the one saved.
-            swf_VOUT.SetVariable("ll_0", 479 - Math.Ceiling((VOUT_TRIM(Me.Name) / VOUT_Max(Me.Name)) * 415))
+            swf_VOUT.SetVariable("ll_0", V_2_Y(VOUT_TRIM(Me.Name)))
         End If
 
         If BAR_VOUT(3, Me.Name) > VOUT_Max(Me.Name) Then
