@@ -13,7 +13,7 @@ Public Class frm_Monitor_Main
         ' Outside simulation, setup runs only when the device is not write-protected and
         ' Chip_Password returns 1.
         If Simulation_Mode = False Then
-            If W_Protect(Me.Name) = False Then
+            If W_Protect(Me.Name) = 0 Then
                 If Chip_Password(1, Me.Name) = 1 Then
                     Form_Setup()
                 End If
